@@ -1,0 +1,237 @@
+Imports EarthPressure
+Imports EarthPressure.AnalysisGlobals
+Imports ReportPrinting
+
+Partial Public Class frmPile
+    Inherits System.Windows.Forms.Form
+
+
+#Region "Calculate"
+
+    Private Function ValidateInput() As Boolean
+        ReportState.ReportName = StringTable.StringLookup.GetString(13038)
+
+        If ReportState.CurrentProject.JobTitle.Trim = "" Or ReportState.CurrentProject.Client.Trim = "" Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13088)
+            ReportState.CurrentProject.EditProjectInfo(True, False, True, False)
+        End If
+
+        'Remark empty rows
+        Dim X As Short = GetPileGrid.Rows.Count
+        Dim i As Integer
+        Dim j As Integer
+        ' Removing a row shifts the rows after it, so the inner scan stops after one removal and
+        ' starts again from the top. The outer loop makes one pass per data row, which is enough
+        ' to clear every empty row.
+        For i = 1 To X - 1
+            For j = 1 To GetPileGrid.Rows.Count - 1
+                If GetPileGrid.Rows(j)(StringTable.StringLookup.GetString(13182)) Is Nothing Then
+                    GetPileGrid.Rows.Remove(j)
+                    Exit For
+                ElseIf GetPileGrid.Rows(j)(StringTable.StringLookup.GetString(13190)).ToString.Trim = "" Then
+                    GetPileGrid.Rows.Remove(j)
+                    Exit For
+                End If
+            Next
+        Next
+
+        ReportState.ReportName = StringTable.StringLookup.GetString(13198)
+        If Val(SeventhTextBox.Text) < 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13256)
+        End If
+        ' The end depth is checked against the value in the row before the last grid row, after
+        ' empty rows are gone.
+        If Val(EighthTextBox.Text) <= 0 Or Val(EighthTextBox.Text) > Val(GetPileGrid.Rows(GetPileGrid.Rows.Count - 2).Item(StringTable.StringLookup.GetString(13316))) Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13324)
+        End If
+        If Val(NinthTextBox.Text) < 1 Then
+            ' Too few steps is not reported as an error; it silently becomes 100.
+            NinthTextBox.Text = 100
+        End If
+        If Val(EleventhTextBox.Text) < 1 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13466)
+        End If
+        If Val(TenthTextBox.Text) < 1 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13564)
+        End If
+
+        ReportState.ReportName += StringTable.StringLookup.GetString(13672)
+        If Val(SeventhTextBox.Text) = 0 And Val(EighthTextBox.Text) = 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13730)
+        End If
+        If Val(SecondTextBox.Text) <= 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13810)
+        End If
+        If Val(FirstTextBox.Text) <= 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(13908)
+        End If
+        If Val(TwelfthTextBox.Text) < 1 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(14012)
+        End If
+
+        ReportState.ReportName += StringTable.StringLookup.GetString(14104)
+        If Val(ThirdTextBox.Text) <= 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(14162)
+        End If
+        If Val(FourthTextBox.Text) <= 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(14264)
+        End If
+        ReportState.ReportName += StringTable.StringLookup.GetString(14390)
+
+
+        If SecondCheckBox.Checked And Val(FifthTextBox.Text) < 0 Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(14440)
+        End If
+
+        ' Validity depends only on whether the collected text contains this marker, so every error
+        ' message appended above must include it.
+        If Not ReportState.ReportName.Contains(StringTable.StringLookup.GetString(14536)) Then
+            ReportState.ReportName += StringTable.StringLookup.GetString(14542)
+            ReportState.ReportName += StringTable.StringLookup.GetString(14606)
+            Return True
+        Else
+            ReportState.ReportName += StringTable.StringLookup.GetString(14680)
+            ReportState.ReportName += StringTable.StringLookup.GetString(14744)
+            Dim frm As New frmVerifyError
+            frm.VerifyTextBox.Text = ReportState.ReportName
+            frm.OkButton.Select()
+            frm.ShowDialog()
+            Return False
+        End If
+    End Function
+
+    Private Sub CalculatePiles(Optional ByVal bolShow As Boolean = True)
+        ' Invalid input leaves the earlier results in place, because ReportOptions is replaced
+        ' only after validation passes.
+        If ValidateInput() = False Then Exit Sub
+        ReportState.ReportOptions = New WallAnalysis
+
+        Me.Cursor = Cursors.WaitCursor
+
+        'Calculate the location of output
+        Dim i As Integer
+        Dim D1 As Single = Val(SeventhTextBox.Text)
+        Dim D2 As Single = Val(EighthTextBox.Text)
+        ' Depth step between outputs, for example D1 = 0, D2 = 10 and 100 steps gives 0.1.
+        Dim QStep As Single = (D2 - D1) / Val(NinthTextBox.Text)
+
+        ' A VB array bound is the upper index, so this holds steps + 1 entries. That matches the
+        ' depths from D1 to D2 inclusive, e.g. 101 entries for 100 steps.
+        ReportState.PrintItems = New SoilProperties(CInt(Val(NinthTextBox.Text))) {}
+        ReportState.ReportRows = New List(Of SoilLayer)
+        Dim tkNewItem As SoilLayer
+        ' Rows with zero in this column are skipped, so RowIndex can have gaps.
+        For i = 1 To GetPileGrid.Rows.Count - 1 'Layer depth should be ordered with asending order
+            If Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14806))) = 0 Then Continue For
+            tkNewItem = New SoilLayer
+            With tkNewItem
+                .RowIndex = i 'grid row no
+                .LayerName = GetPileGrid.Rows(i)(1)
+                .WeightFactor = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14814)))
+                .SoilGroup = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14820)))
+                .SurchargeType = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14828)))
+                .Offset = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14836)))
+                .Cohesion = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14844)))
+                .FrictionAngle = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14852)))
+                .LayerModulus = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14860)))
+                .ShearRatio = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14868)))
+
+                If ((GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14878))).ToString.StartsWith(StringTable.StringLookup.GetString(14886))) Then
+                    .SoilType = LoadType.Included
+                Else
+                    .SoilType = LoadType.Excluded
+                End If
+                .Thickness = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14892)))
+                .UnitWeight = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14900)))
+                ' The top depth is the column value minus the layer thickness.
+                .TopDepth = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14908))) - .Thickness
+                .BottomDepth = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14916)))
+                ' This ends as the bottom depth of the last layer that was added.
+                ReportState.ZoomFactor = .BottomDepth
+            End With
+            ReportState.ReportRows.Add(tkNewItem)
+
+            With ReportState.ReportOptions
+                .ReportTitle += tkNewItem.ToSummary
+            End With
+        Next
+        AnalysisGlobals.Units = CalculationMode.Pile
+        With ReportState.ReportOptions
+            .Project = ReportState.CurrentProject
+            .Settings.Conditions.FirstFlag = FirstCheckBox.Checked
+            .Settings.Conditions.SecondFlag = GetFirstCheckBox.Checked
+            .Settings.Conditions.StartDepth = CSng(Val(SeventhTextBox.Text))
+            .Settings.Conditions.EndDepth = CSng(Val(EighthTextBox.Text))
+            .Settings.Conditions.FirstLevel = Val(GetSecondTextBox.Text)
+            .Settings.Conditions.SecondLevel = Val(GetThirdTextBox.Text)
+            .Settings.Conditions.ThirdLevel = Val(GetFourthTextBox.Text)
+            ' Combo indexes become 1-based codes; no selection (-1) gives 0.
+            .DesignMethod = (GetPileComboBox.SelectedIndex + 1)
+            .Profile.Layers = ReportState.ReportRows
+            .Profile.FrictionInput.UserCapacity = Val(FifthTextBox.Text)
+            .Profile.FrictionInput.IsUserDefined = SecondCheckBox.Checked
+            .Section.Length = Val(SecondTextBox.Text)
+            .Section.Width = Val(FirstTextBox.Text)
+            ' A percent becomes a fraction, e.g. 25 gives 0.25. It is 0 when unchecked.
+            .Section.ReductionRatio = IIf(GetFirstCheckBox.Checked, Val(GetFirstTextBox.Text) / 100, 0)
+            .Material.Grade = (FirstComboBox.SelectedIndex)
+            .Material.Strength = Val(ThirdTextBox.Text)
+            .Material.Stiffness = Val(FourthTextBox.Text)
+            .UseMaximumPressure = GetSecondCheckBox.Checked
+            .UseLimitingState = GetThirdCheckBox.Checked
+            .WallCondition = SecondComboBox.SelectedIndex + 1
+            .Spacing.MinimumFactor = Val(EleventhTextBox.Text)
+            .Spacing.MinimumRatio = Val(TenthTextBox.Text)
+            ' The factor is 1 unless the option is checked.
+            .LoadFactor = IIf(FirstCheckBox.Checked, Val(TwelfthTextBox.Text), 1)
+
+            .Settings.Mode = PileOption.Standard
+            If ThirdComboBox.SelectedIndex = 0 Then
+                .Settings.StartLevel = LevelCode.Top
+                .Settings.EndLevel = LevelCode.Bottom
+            End If
+        End With
+        Dim iCount As Integer = -1
+        ' The extra half step absorbs Single rounding so the final depth D2 is still reached. With
+        ' 0 to 10 by 0.1, iCount runs 0 to 100.
+        For CurrentY As Single = D1 To D2 + QStep / 2 Step QStep
+            iCount += 1
+            ' WallHeight is set on the type, not the instance, and it is set before each read of
+            ' the values at this depth.
+            WallAnalysis.WallHeight = CurrentY
+            With ReportState.PrintItems(iCount)
+                .PropertyOne = CurrentY
+                .PropertyTwo = ReportState.ReportOptions.ComputePassiveForce
+                .PropertyThree = ReportState.ReportOptions.ComputeActiveForce
+                .PropertyFour = ReportState.ReportOptions.SelfWeight
+                .PropertyFive = ReportState.ReportOptions.TotalForce
+
+                .PropertySix = ReportState.ReportOptions.Coefficients.FirstCoefficient
+                .PropertySeven = ReportState.ReportOptions.Coefficients.SecondCoefficient
+                .PropertyEight = ReportState.ReportOptions.Coefficients.ThirdCoefficient
+
+                .PropertyNine = ReportState.ReportOptions.Profile.LayerAt(CurrentY).Offset
+
+                ' A zero offset is stored as -99999.
+                If .PropertyNine = 0 Then
+                    .PropertyNine = -99999
+                End If
+                ' Pressures are filled only for the first mode; otherwise PropertyTen to
+                ' PropertyThirteen keep their defaults.
+                If ThirdComboBox.SelectedIndex = 0 Then
+                    ReportState.ReportOptions.ComputePressures(OutputFormat.Standard)
+                    .PropertyTen = ReportState.ReportOptions.Pressures.ValueOne
+                    .PropertyEleven = ReportState.ReportOptions.Pressures.ValueTwo
+                    .PropertyTwelve = ReportState.ReportOptions.Pressures.ValueThree
+                    .PropertyThirteen = ReportState.ReportOptions.Pressures.ValueFour
+                End If
+            End With
+        Next
+
+        Me.Cursor = Cursors.Default
+        ' Passing False computes the results without showing them.
+        If bolShow Then LoadResults()
+    End Sub
+
+#End Region
+End Class
