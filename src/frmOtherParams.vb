@@ -10,4 +10,20 @@ Public Class frmOtherParams
         InitializeComponent()
     End Sub
 
+    Friend Function GetChNq() As C1.Win.C1Chart.C1Chart
+        Return chNq
+    End Function
+
+    Friend Function GetChNc() As C1.Win.C1Chart.C1Chart
+        Return chNc
+    End Function
+
+    Friend Function GetChCa() As C1.Win.C1Chart.C1Chart
+        Return chCa
+    End Function
+
+    Friend Function GetChKsTan() As C1.Win.C1Chart.C1Chart
+        Return chKsTanFI
+    End Function
+
 End Class

@@ -5,21 +5,20 @@ Imports ReportPrinting
 Partial Public Class frmPile
     Inherits Form
 
-    Friend WithEvents _optionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _lookupMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _homePageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _languageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _windowsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _webMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _appleMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _platformSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _supportContactMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _feedbackMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _feedbackSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _preferencesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _preferencesSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _skinMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optionsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lookupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents homePageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents languageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents windowsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents webMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents appleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents platformSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents supportContactMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents feedbackMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents feedbackSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents preferencesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents preferencesSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents skinMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 #Region "scale hd tick"
     Private Sub DrawThresholdLine(ByVal e As C1.Win.C1Chart.C1Chart)
@@ -59,18 +58,18 @@ Partial Public Class frmPile
     ''' End stops the whole process at once, so closing this window ends the application even if
     ''' other forms are still open.
     ''' </summary>
-    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         End
     End Sub
 
-    Private Sub ConfirmExit(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ConfirmExit(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Answering No cancels the close and leaves the form open; only Yes lets the close go on
         ' to OnFormClosed.
         If MsgBox("Do you want to close RalmeZa?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then e.Cancel = True
 
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReportState.CurrentProject = New JaldetiaTools.Project(False)
         ReportState.PilePrefFolder = GetSetting(ReportState.SettingsAppName, "Preferences", "PileFolder", "")
         ReportState.LogoPath = GetSetting(ReportState.SettingsAppName, "Preferences", "MDBFileName", "")
@@ -86,7 +85,7 @@ Partial Public Class frmPile
         _defaultsApplied = True
         Call ResetInputs()
         If ReportState.IsInitialized = True Then
-            Call OPFE(Application.StartupPath & "\" & DefaultDBAccessFileName)
+            Call f_LoadFromFile(Application.StartupPath & "\" & DefaultDBAccessFileName)
             GetStatusTimeLabel.ForeColor = Color.DarkRed
         Else
             GetStatusTimeLabel.ForeColor = Color.DarkGreen
@@ -113,9 +112,9 @@ Partial Public Class frmPile
         Next
     End Sub
 
-    Private Sub OnGridCellChanged(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub OnGridCellChanged(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.CellChanged
         If e.Col = 3 Then
-            Me.doit(GetPictureBox.CreateGraphics)
+            Me.subPaintSchem(GetPictureBox.CreateGraphics)
         End If
         If e.Col = 2 Then ' THE SOIL RELATIVE DENSITY SHOULD BE COPIED UNDER THE REFUSAL IF ANY: PLEASE NOTE THAT REFUSAL IS ALLOWED LIKE SOFT SOIL/VERY DENSE SOIL
 
@@ -124,9 +123,10 @@ Partial Public Class frmPile
                 ' column 2.
                 GetPileGrid.Rows(e.Row)(5) = GetPileGrid.Rows(e.Row)(2)
             ElseIf e.Row > 1 Then
-                GetPileGrid.Rows(e.Row)(5) += GetPileGrid.Rows(e.Row - 1)(2)
+                ' The bottom of a layer is the bottom of the one above plus its own thickness.
+                GetPileGrid.Rows(e.Row)(5) = Val(GetPileGrid.Rows(e.Row - 1)(5)) + Val(GetPileGrid.Rows(e.Row)(2))
             End If
-            Me.doit(GetPictureBox.CreateGraphics)
+            Me.subPaintSchem(GetPictureBox.CreateGraphics)
         End If
         If e.Col = 6 Then
             GetPileNameBox.Text = GetPileGrid.Rows(e.Row)(6)
@@ -136,13 +136,13 @@ Partial Public Class frmPile
         UpdateTotalLabel()
     End Sub
 
-    Private Sub OnGridRowEntered(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub OnGridRowEntered(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.AfterAddRow
         ' Entering a row always overwrites column 6 with this placeholder, replacing any value
         ' already there.
         GetPileGrid.Rows(e.Row)(6) = "ENTER VALUE"
     End Sub
 
-    Private Sub OnGridBeforeEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub OnGridBeforeEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.BeforeEdit
         If e.Col = 4 Then
             ' Column 4 can only be edited when column 2 equals CON_CENTRIFUGAL.
             If GetPileGrid.Rows(e.Row)(2) <> CON_CENTRIFUGAL Then e.Cancel = True
@@ -152,7 +152,7 @@ Partial Public Class frmPile
     End Sub
 
 
-    Private Sub OnTypeSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnTypeSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstComboBox.SelectedIndexChanged
         ' Choices 1 and 2 force SecondComboBox to index 1 and lock it, and choice 0 unlocks it
         ' without changing its selection.
         Select Case FirstComboBox.SelectedIndex

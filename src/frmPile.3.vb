@@ -28,7 +28,7 @@ Partial Public Class frmPile
                 If GetPileGrid.Rows(j)(StringTable.StringLookup.GetString(13182)) Is Nothing Then
                     GetPileGrid.Rows.Remove(j)
                     Exit For
-                ElseIf GetPileGrid.Rows(j)(StringTable.StringLookup.GetString(13190)).ToString.Trim = "" Then
+                ElseIf GetPileGrid.Rows(j)(StringTable.StringLookup.GetString(13182)).ToString.Trim = "" Then
                     GetPileGrid.Rows.Remove(j)
                     Exit For
                 End If
@@ -41,7 +41,7 @@ Partial Public Class frmPile
         End If
         ' The end depth is checked against the value in the row before the last grid row, after
         ' empty rows are gone.
-        If Val(EighthTextBox.Text) <= 0 Or Val(EighthTextBox.Text) > Val(GetPileGrid.Rows(GetPileGrid.Rows.Count - 2).Item(StringTable.StringLookup.GetString(13316))) Then
+        If Val(EighthTextBox.Text) <= 0 Or Val(EighthTextBox.Text) > Val(GetPileGrid.Rows(GetPileGrid.Rows.Count - 2).Item(StringTable.StringLookup.GetString(14916))) Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13324)
         End If
         If Val(NinthTextBox.Text) < 1 Then
@@ -65,7 +65,7 @@ Partial Public Class frmPile
         If Val(FirstTextBox.Text) <= 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13908)
         End If
-        If Val(TwelfthTextBox.Text) < 1 Then
+        If Val(SixthTextBox.Text) < 1 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(14012)
         End If
 
@@ -120,12 +120,12 @@ Partial Public Class frmPile
         ReportState.PrintItems = New SoilProperties(CInt(Val(NinthTextBox.Text))) {}
         ReportState.ReportRows = New List(Of SoilLayer)
         Dim tkNewItem As SoilLayer
-        ' Rows with zero in this column are skipped, so RowIndex can have gaps.
+        ' Rows with zero in this column are skipped, so LayerNumber can have gaps.
         For i = 1 To GetPileGrid.Rows.Count - 1 'Layer depth should be ordered with asending order
-            If Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14806))) = 0 Then Continue For
+            If Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14892))) = 0 Then Continue For
             tkNewItem = New SoilLayer
             With tkNewItem
-                .RowIndex = i 'grid row no
+                .LayerNumber = i 'grid row no
                 .LayerName = GetPileGrid.Rows(i)(1)
                 .WeightFactor = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14814)))
                 .SoilGroup = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14820)))
@@ -137,14 +137,14 @@ Partial Public Class frmPile
                 .ShearRatio = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14868)))
 
                 If ((GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14878))).ToString.StartsWith(StringTable.StringLookup.GetString(14886))) Then
-                    .SoilType = LoadType.Included
+                    .SoilType = LoadType.Granular
                 Else
                     .SoilType = LoadType.Excluded
                 End If
                 .Thickness = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14892)))
                 .UnitWeight = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14900)))
                 ' The top depth is the column value minus the layer thickness.
-                .TopDepth = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14908))) - .Thickness
+                .TopDepth = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14916))) - .Thickness
                 .BottomDepth = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14916)))
                 ' This ends as the bottom depth of the last layer that was added.
                 ReportState.ZoomFactor = .BottomDepth
@@ -152,43 +152,44 @@ Partial Public Class frmPile
             ReportState.ReportRows.Add(tkNewItem)
 
             With ReportState.ReportOptions
-                .ReportTitle += tkNewItem.ToSummary
+                ' The grid is kept as rows ended by "|" with cells joined by ",", as f_LoadFromFile reads it.
+                .ReportTitle += String.Join(",", Enumerable.Range(1, GetPileGrid.Cols.Count - 2).Select(Function(c) CStr(GetPileGrid.Rows(i)(c)))) & "|"
             End With
         Next
-        AnalysisGlobals.Units = CalculationMode.Pile
+        AnalysisGlobals.Units = CalculationMode.SI
         With ReportState.ReportOptions
             .Project = ReportState.CurrentProject
-            .Settings.Conditions.FirstFlag = FirstCheckBox.Checked
-            .Settings.Conditions.SecondFlag = GetFirstCheckBox.Checked
-            .Settings.Conditions.StartDepth = CSng(Val(SeventhTextBox.Text))
-            .Settings.Conditions.EndDepth = CSng(Val(EighthTextBox.Text))
-            .Settings.Conditions.FirstLevel = Val(GetSecondTextBox.Text)
-            .Settings.Conditions.SecondLevel = Val(GetThirdTextBox.Text)
-            .Settings.Conditions.ThirdLevel = Val(GetFourthTextBox.Text)
+            .Settings.Parameters.UseLateralLimit = FirstCheckBox.Checked
+            .Settings.Parameters.UseInclination = GetFirstCheckBox.Checked
+            .Settings.Parameters.FirstFactor = CSng(Val(SeventhTextBox.Text))
+            .Settings.Parameters.SecondFactor = CSng(Val(EighthTextBox.Text))
+            .Settings.Parameters.ThirdFactor = Val(GetSecondTextBox.Text)
+            .Settings.Parameters.FourthFactor = Val(GetThirdTextBox.Text)
+            .Settings.Parameters.FifthFactor = Val(GetFourthTextBox.Text)
             ' Combo indexes become 1-based codes; no selection (-1) gives 0.
             .DesignMethod = (GetPileComboBox.SelectedIndex + 1)
             .Profile.Layers = ReportState.ReportRows
-            .Profile.FrictionInput.UserCapacity = Val(FifthTextBox.Text)
-            .Profile.FrictionInput.IsUserDefined = SecondCheckBox.Checked
-            .Section.Length = Val(SecondTextBox.Text)
-            .Section.Width = Val(FirstTextBox.Text)
+            .Profile.Water.Level = Val(FifthTextBox.Text)
+            .Profile.Water.HasWaterTable = SecondCheckBox.Checked
+            .Section.TopWidth = Val(SecondTextBox.Text)
+            .Section.BottomWidth = Val(FirstTextBox.Text)
             ' A percent becomes a fraction, e.g. 25 gives 0.25. It is 0 when unchecked.
-            .Section.ReductionRatio = IIf(GetFirstCheckBox.Checked, Val(GetFirstTextBox.Text) / 100, 0)
-            .Material.Grade = (FirstComboBox.SelectedIndex)
-            .Material.Strength = Val(ThirdTextBox.Text)
-            .Material.Stiffness = Val(FourthTextBox.Text)
+            .Section.Cover = IIf(GetFirstCheckBox.Checked, Val(GetFirstTextBox.Text) / 100, 0)
+            .Material.MaterialName = (FirstComboBox.SelectedIndex)
+            .Material.UnitWeight = Val(ThirdTextBox.Text)
+            .Material.SaturatedUnitWeight = Val(FourthTextBox.Text)
             .UseMaximumPressure = GetSecondCheckBox.Checked
             .UseLimitingState = GetThirdCheckBox.Checked
             .WallCondition = SecondComboBox.SelectedIndex + 1
-            .Spacing.MinimumFactor = Val(EleventhTextBox.Text)
-            .Spacing.MinimumRatio = Val(TenthTextBox.Text)
+            .Spacing.AlongSpacing = Val(EleventhTextBox.Text)
+            .Spacing.AcrossSpacing = Val(TenthTextBox.Text)
             ' The factor is 1 unless the option is checked.
-            .LoadFactor = IIf(FirstCheckBox.Checked, Val(TwelfthTextBox.Text), 1)
+            .LoadFactor = IIf(FirstCheckBox.Checked, Val(SixthTextBox.Text), 1)
 
-            .Settings.Mode = PileOption.Standard
+            .Settings.SoilGroupSetting = PileOption.Standard
             If ThirdComboBox.SelectedIndex = 0 Then
-                .Settings.StartLevel = LevelCode.Top
-                .Settings.EndLevel = LevelCode.Bottom
+                .Settings.Standard = LevelCode.EndBearing
+                .Settings.StandardCase = LevelCode.SkinFriction
             End If
         End With
         Dim iCount As Integer = -1
@@ -206,9 +207,9 @@ Partial Public Class frmPile
                 .PropertyFour = ReportState.ReportOptions.SelfWeight
                 .PropertyFive = ReportState.ReportOptions.TotalForce
 
-                .PropertySix = ReportState.ReportOptions.Coefficients.FirstCoefficient
-                .PropertySeven = ReportState.ReportOptions.Coefficients.SecondCoefficient
-                .PropertyEight = ReportState.ReportOptions.Coefficients.ThirdCoefficient
+                .PropertySix = ReportState.ReportOptions.Coefficients.PassiveCoefficient
+                .PropertySeven = ReportState.ReportOptions.Coefficients.ActiveCoefficient
+                .PropertyEight = ReportState.ReportOptions.Coefficients.CoefficientAtDepth
 
                 .PropertyNine = ReportState.ReportOptions.Profile.LayerAt(CurrentY).Offset
 
@@ -219,11 +220,11 @@ Partial Public Class frmPile
                 ' Pressures are filled only for the first mode; otherwise PropertyTen to
                 ' PropertyThirteen keep their defaults.
                 If ThirdComboBox.SelectedIndex = 0 Then
-                    ReportState.ReportOptions.ComputePressures(OutputFormat.Standard)
-                    .PropertyTen = ReportState.ReportOptions.Pressures.ValueOne
-                    .PropertyEleven = ReportState.ReportOptions.Pressures.ValueTwo
-                    .PropertyTwelve = ReportState.ReportOptions.Pressures.ValueThree
-                    .PropertyThirteen = ReportState.ReportOptions.Pressures.ValueFour
+                    ReportState.ReportOptions.ComputePressures(OutputFormat.Smooth)
+                    .PropertyTen = ReportState.ReportOptions.Pressures.ActiveComponent
+                    .PropertyEleven = ReportState.ReportOptions.Pressures.SurchargeComponent
+                    .PropertyTwelve = ReportState.ReportOptions.Pressures.ReactionComponent
+                    .PropertyThirteen = ReportState.ReportOptions.Pressures.TotalPressure
                 End If
             End With
         Next

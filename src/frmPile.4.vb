@@ -290,11 +290,11 @@ Partial Public Class frmPile
                     frmTables.SetPallChart(chart)
                 End If
 
-                If Me.txtCWL.Text <> "" Then
+                If Me.ThirdTextBox2.Text <> "" Then
                     chart = frmTables.GetPallChart()
                     ' With no dead-load value the far edge is -99999, which AddAlarmZone replaces
                     ' with the pall chart's X axis maximum. The red dead-load zone is added first.
-                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, CSng(Val(Me.txtCWL.Text)), CSng(IIf(Me.GetSecondTextBox().Text <> "", Val(Me.GetSecondTextBox().Text), -99999)))
+                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, CSng(Val(Me.ThirdTextBox2.Text)), CSng(IIf(Me.GetSecondTextBox().Text <> "", Val(Me.GetSecondTextBox().Text), -99999)))
                     frmTables.SetPallChart(chart)
                     'cwl needs to be below deadload line
                 End If
@@ -327,16 +327,16 @@ Partial Public Class frmPile
         End With
         chart.ChartArea.PlotArea.AlarmZones.Add(c1Alarm)
     End Sub
-    Private Sub HandleOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstCheckBox.CheckedChanged
         ' The end field and its label follow the check box, and focus moves to the field only when
         ' it becomes enabled.
-        Me.txtUnit2End.Enabled = Me.FirstCheckBox.Checked
+        Me.SixthTextBox.Enabled = Me.FirstCheckBox.Checked
         Me.GetLabel7().Visible = Me.FirstCheckBox.Checked
         If Me.FirstCheckBox.Checked = True Then
-            Me.txtUnit2End.Select()
+            Me.SixthTextBox.Select()
         End If
     End Sub
-    Private Sub HandleSecondOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleSecondOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondCheckBox.CheckedChanged
         Me.FifthTextBox.Enabled = Me.SecondCheckBox.Checked
         If Me.FifthTextBox.Enabled = True Then
             Me.FifthTextBox.Select()
@@ -345,9 +345,9 @@ Partial Public Class frmPile
         ' leaves the toggle itself applied.
         On Error Resume Next
         'Preset the graphics scale
-        Me.PresetGraphicsScale(Me.GetPictureBox().CreateGraphics)
+        Me.subPaintSchem(Me.GetPictureBox().CreateGraphics)
     End Sub
-    Private Sub ResetInputs()
+    Private Sub ResetInputs() Handles NinthMenuItem.Click
         ' When defaults are already marked as applied, nothing is asked and nothing changes.
         If _defaultsApplied = False Then
             ' Yes runs AddPileEntries and then resets the fields. No skips AddPileEntries but
@@ -366,7 +366,7 @@ Partial Public Class frmPile
             Me.SecondComboBox.SelectedIndex = 0
             Me.FirstTextBox.Text = ""
             Me.SecondTextBox.Text = ""
-            Me.txtUnit2End.Text = 1.5
+            Me.SixthTextBox.Text = 1.5
             Me.FirstCheckBox.Checked = False
             Me.SeventhTextBox.Text = ""
             Me.EighthTextBox.Text = ""
@@ -381,5 +381,12 @@ Partial Public Class frmPile
             ' The current project is replaced, so unsaved data in it is lost.
             ReportState.CurrentProject = New JaldetiaTools.Project(False)
         End If
+    End Sub
+
+    Private Sub AddPileEntries()
+        ' Erases the calculation results kept from the last run.
+        ReportState.PrintItems = New EarthPressure.AnalysisGlobals.SoilProperties(0) {}
+        ReportState.ReportRows = New List(Of EarthPressure.AnalysisGlobals.SoilLayer)
+        ReportState.ReportOptions = New EarthPressure.AnalysisGlobals.WallAnalysis
     End Sub
 End Class

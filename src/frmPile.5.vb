@@ -11,29 +11,29 @@ Partial Public Class frmPile
             Me.GetStatusMessageLabel().Text = .FilePath
             ' Unit system codes are offset by 101 in the list, so code 101 selects index 0 and 102
             ' selects index 1.
-            Me.ThirdComboBox().SelectedIndex = .Settings.UnitSystem - 101
+            Me.ThirdComboBox().SelectedIndex = .Settings.Standard - 101
             ' Design method is stored 1-based; value 1 selects the first list entry.
             Me.GetPileComboBox().SelectedIndex = .DesignMethod - 1
             Me.GetSecondCheckBox().Checked = .UseMaximumPressure
             Me.GetThirdCheckBox().Checked = .UseLimitingState
-            Me.EleventhTextBox().Text = .Spacing.StartValue
-            Me.TenthTextBox().Text = .Spacing.EndValue
+            Me.EleventhTextBox().Text = .Spacing.AlongSpacing
+            Me.TenthTextBox().Text = .Spacing.AcrossSpacing
             Me.SecondComboBox().SelectedIndex = .WallCondition - 1
-            Me.TopRatioComboBox().SelectedIndex = .Material.TopRatio
-            Me.ThirdTextBox().Text = .Material.Distance
-            Me.FourthTextBox().Text = .Material.SoilHeight
-            Me.GetSecondTextBox().Text = .Settings.Geometry.InclinedLength
-            Me.ConeAngleTextBox().Text = .Settings.Geometry.ConeAngle
-            Me.GetFourthTextBox().Text = .Settings.Geometry.PileLength
-            Me.FirstTextBox().Text = .Section.TipLength
-            Me.SecondTextBox().Text = .Section.TipDiameter
+            Me.TopRatioComboBox().SelectedIndex = .Material.MaterialName
+            Me.ThirdTextBox().Text = .Material.UnitWeight
+            Me.FourthTextBox().Text = .Material.SaturatedUnitWeight
+            Me.GetSecondTextBox().Text = .Settings.Parameters.ThirdFactor
+            Me.ConeAngleTextBox().Text = .Settings.Parameters.FourthFactor
+            Me.GetFourthTextBox().Text = .Settings.Parameters.FifthFactor
+            Me.FirstTextBox().Text = .Section.BottomWidth
+            Me.SecondTextBox().Text = .Section.TopWidth
             Me.LoadFactorTextBox().Text = .LoadFactor
-            Me.FirstCheckBox().Checked = .Settings.Geometry.IsEmbedded
-            Me.SeventhTextBox().Text = .Settings.Geometry.Width
-            Me.EighthTextBox().Text = .Settings.Geometry.Depth
+            Me.FirstCheckBox().Checked = .Settings.Parameters.UseLateralLimit
+            Me.SeventhTextBox().Text = .Settings.Parameters.FirstFactor
+            Me.EighthTextBox().Text = .Settings.Parameters.SecondFactor
             Me.NinthTextBox().Text = ""
-            Me.FifthTextBox().Text = .Profile.GroundWater.Level
-            Me.SecondCheckBox().Checked = .Profile.GroundWater.Exists
+            Me.FifthTextBox().Text = .Profile.Water.Level
+            Me.SecondCheckBox().Checked = .Profile.Water.HasWaterTable
             If .ReportTitle <> "" Then
                 ' The soil grid is kept in ReportTitle as rows joined by "|" with cells joined by
                 ' ",". Nothing is loaded into the grid when it is empty.
@@ -103,7 +103,7 @@ Partial Public Class frmPile
 #End Region
 
 #Region "GUI Control"
-    Private Sub cmbPrimarySI_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbPrimarySI_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdComboBox.SelectedIndexChanged
         ' Only the first unit system shows the grid and its related controls.
         Dim bAll As Boolean = IIf(Me.ThirdComboBox().SelectedIndex = 0, False, True)
         Me.GetPileGrid().Visible = Not bAll
@@ -113,16 +113,16 @@ Partial Public Class frmPile
         Me.SecondComboBox().Visible = Not bAll
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhMenuItem.Click
+        ' Close asks first; only Yes goes on to OnFormClosed, which ends the program.
         Me.Close()
-        End
     End Sub
-    Private Sub chkTwoSoil_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkTwoSoil_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstCheckBox2.CheckedChanged
         Me.GetFirstTextBox().Enabled = Me.GetFirstCheckBox().Checked
         If Me.GetFirstTextBox().Enabled Then Me.GetFirstTextBox().Select()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
         With ReportPrinting.ReportState.CurrentProject
             .About.CompanyName = My.Application.Info.CompanyName
             .About.CopyRight = My.Application.Info.Copyright
@@ -133,11 +133,11 @@ Partial Public Class frmPile
         End With
     End Sub
 
-    Private Sub tsbNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Call CalculatePiles(True)
     End Sub
 
-    Private Sub tsbSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         If ValidateInput() Then
             f_SaveInfo()
         Else
@@ -146,16 +146,16 @@ Partial Public Class frmPile
         End If
     End Sub
 
-    Private Sub tsbOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Call f_LoadFromFile("")
     End Sub
 
-    Private Sub tsbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ToolStripMenuItem7.Click
         Call f_EditProjectDetails()
     End Sub
 
 
-    Private Sub frmSheetPile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub frmSheetPile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox.Paint
         Call subPaintSchem(e.Graphics)
     End Sub
     ''' <summary>
@@ -281,7 +281,7 @@ Partial Public Class frmPile
                     If Me.GetPileGrid().Rows(i)(1) IsNot Nothing Then
                         ' The label sits 3 px inside the top-left of its layer, with ft in Feet
                         ' mode and m otherwise.
-                        g.DrawString(Me.GetPileGrid().Rows(i)(1).ToString.ToUpper & ", " & iDepth & ", " & IIf(EarthPressure.AnalysisGlobals.Units = EarthPressure.AnalysisGlobals.CalculationMode.Feet, "ft", "m") & "", New Drawing.Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Pixel), Brushes.DarkRed, xStart + 3, iGround + iDepthSum * scaleFactor + 3)
+                        g.DrawString(Me.GetPileGrid().Rows(i)(1).ToString.ToUpper & ", " & iDepth & ", " & IIf(EarthPressure.AnalysisGlobals.Units = EarthPressure.AnalysisGlobals.CalculationMode.Imperial, "ft", "m") & "", New Drawing.Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Pixel), Brushes.DarkRed, xStart + 3, iGround + iDepthSum * scaleFactor + 3)
                     End If
 
 
@@ -298,7 +298,7 @@ Partial Public Class frmPile
         subPaintSchem(Me.GetPictureBox().CreateGraphics)
     End Sub
 
-    Private Sub Schematic_Redraw(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Schematic_Redraw(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTextBox.TextChanged, SecondTextBox.TextChanged, EighthTextBox.TextChanged, FifthTextBox.TextChanged, SixthTextBox.TextChanged
         On Error Resume Next
         subPaintSchem(Me.GetPictureBox().CreateGraphics)
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class frmPile
 #End Region
 
 #Region "Soil Properties"
-    Private Sub FillSoilPopulation(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FillSoilPopulation(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
         With ReportPrinting.ReportState.ReportOptions.Project.Export
             .Clear()
             ' Only the soil grid is offered for export.
@@ -315,7 +315,7 @@ Partial Public Class frmPile
         End With
     End Sub
 
-    Private Sub menuOutputProperties_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuOutputProperties_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ThirdMenuItem2.Click
         Try
             ReportPrinting.ReportState.ReportOptions.Project.EditProjectInfo(False, False, True, False)
         Catch ex As Exception
@@ -325,12 +325,12 @@ Partial Public Class frmPile
 #End Region
 
 #Region "Edit/New/Analyse"
-    Private Sub menuNewSoil_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuNewSoil_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         Call CalculatePiles(False)
         ShowPileCharts()
     End Sub
 
-    Private Sub chkPileCap_CheckedChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPileCap_CheckedChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles PileComboBox.SelectedIndexChanged
         ' Design method index 0 clears and locks the pile name and resets both selectors to their
         ' first entry. Any other method unlocks them on their second entry.
         If Me.GetPileComboBox().SelectedIndex = 0 Then
@@ -348,7 +348,7 @@ Partial Public Class frmPile
             Me.GetTypeSelector().Enabled = True
         End If
     End Sub
-    Private Sub cmbStickup_SelectedIndexChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbStickup_SelectedIndexChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles SecondComboBox.SelectedIndexChanged
         ' Index 0 locks the type selector on its first entry, and any other index unlocks it on
         ' the second.
         If Me.SecondComboBox().SelectedIndex = 0 Then

@@ -6,12 +6,7 @@ Imports ReportPrinting
 Partial Public Class frmPile
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Raster operation passed to BitBlt; it copies source pixels to the bitmap unchanged.
-    ''' </summary>
-    Private Const SrcCopyRop As Integer = &HCC0020
-
-    Private Sub OnGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PileGrid.SelChange
 
         On Error Resume Next
 
@@ -25,9 +20,9 @@ Partial Public Class frmPile
             GetPileGroup().Visible = False
 
 
-            GetPileNameBox().Text = CStr(GetPileGrid().Rows(GetPileGrid().Row)(19))
-            GetTypeSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(21))
-            GetPileSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(22))
+            GetPileNameBox().Text = CStr(GetPileGrid().Rows(GetPileGrid().Row)(20))
+            GetTypeSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(30))
+            GetPileSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(28))
 
             ' With the first option of SecondComboBox only type 0 is allowed; otherwise type 0 is
             ' not, and is bumped to 1.
@@ -41,7 +36,7 @@ Partial Public Class frmPile
 
             ' The grid keeps the level in tenths-free units and the bar holds ten times it, e.g.
             ' "7.5" gives 75; SyncTrackBarValue divides back.
-            GetLevelTrackBar().Value = Val(GetPileGrid().Rows(GetPileGrid().Row)(23).ToString) * 10
+            GetLevelTrackBar().Value = Val(GetPileGrid().Rows(GetPileGrid().Row)(31).ToString) * 10
 
         Else
             GetGroupBox1().Visible = False
@@ -56,12 +51,12 @@ Partial Public Class frmPile
 
 
         If GetPileGrid().Rows(GetPileGrid().Row)(25) IsNot Nothing Then
-            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.GetDesignValue(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
+            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
         End If
 
     End Sub
 
-    Private Sub OnPileTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPileTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PileSelector.SelectedIndexChanged
 
         On Error Resume Next
 
@@ -99,7 +94,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnSecondaryTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSecondaryTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TypeSelector.SelectedIndexChanged
 
         On Error Resume Next
 
@@ -130,9 +125,9 @@ Partial Public Class frmPile
 
         Try
             ' The level enum starts one above the combo index, hence the +1.
-            GetCountLabel().Text = "Allowable stress = " & Math.Round(ReportState.ReportOptions.Coefficients.GetAllowableStress(CSng(Val(GetPileNameBox().Text)), CType(GetPileSelector().SelectedIndex, AnalysisGlobals.PileType), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel), CType(GetTypeSelector().SelectedIndex, AnalysisGlobals.PileOption)), 1) & " Pa"
+            GetCountLabel().Text = "Allowable stress = " & Math.Round(ReportState.ReportOptions.Coefficients.PassiveCoefficientOf(CSng(Val(GetPileNameBox().Text)), CType(GetPileSelector().SelectedIndex, AnalysisGlobals.PileType), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel), CType(GetTypeSelector().SelectedIndex, AnalysisGlobals.PileOption)), 1) & " Pa"
 
-            GetCountLabel().Text &= vbCrLf & "Yield stress - LRFD = " & Math.Round(ReportState.ReportOptions.Coefficients.GetDesignValue(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
+            GetCountLabel().Text &= vbCrLf & "Yield stress - LRFD = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
 
         Catch ex As Exception
             GetCountLabel().Text = "Allowable stress = NaN"
@@ -141,7 +136,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnValueTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnValueTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PileNameBox.TextChanged
 
         ' Runs before On Error Resume Next; it handles its own errors.
         RefreshResultLabels()
@@ -152,7 +147,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnPileValueLostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPileValueLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PileValueBox.LostFocus
 
         On Error Resume Next
 
@@ -162,13 +157,13 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnTrackBarScroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTrackBarScroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles LevelTrackBar.Scroll
 
         SyncTrackBarValue()
 
     End Sub
 
-    Private Sub OnTrackBarValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTrackBarValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LevelTrackBar.ValueChanged
 
         SyncTrackBarValue()
 
@@ -185,7 +180,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnDeleteRowClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         On Error Resume Next
 
@@ -198,13 +193,13 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OnInfoClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnInfoClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthMenuItem.Click
         If ValidateInput() = True Then
             MsgBox("Please launch the program from within Autocad", MsgBoxStyle.Information, Nothing)
         End If
     End Sub
 
-    Private Sub OnPreviewClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPreviewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem2.Click
 
 
         Try
@@ -233,7 +228,7 @@ Partial Public Class frmPile
         End Try
     End Sub
 
-    Private Sub OnSaveLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub OnSaveLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLink.LinkClicked
         Try
             Dim Browse As New System.Windows.Forms.SaveFileDialog
 
@@ -313,7 +308,7 @@ Partial Public Class frmPile
 
     End Function
 
-    Private Sub OnLicenseClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnLicenseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalculateMenuItem.Click
         ShowLicenseManager()
 
 
@@ -390,7 +385,7 @@ Partial Public Class frmPile
     End Sub
 
 
-    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LookupMenuItem.Click
 
         On Error Resume Next
 
@@ -398,13 +393,13 @@ Partial Public Class frmPile
     End Sub
 
 
-    Private Sub OnShowFormClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnShowFormClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdMenuItem.Click
         CalculatePiles(True)
 
     End Sub
 
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthMenuItem2.Click
         ShowPileCharts()
     End Sub
 End Class

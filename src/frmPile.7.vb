@@ -2,41 +2,41 @@ Option Strict On
 Partial Public Class frmPile
     Inherits Form
 
-    Private Sub OpenFirstLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenFirstLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click, ToolStripButton9.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic1")
     End Sub
 
-    Private Sub OpenSecondLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSecondLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic2")
     End Sub
 
-    Private Sub OpenThirdLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenThirdLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles HintLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic3")
     End Sub
 
-    Private Sub OpenFourthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenFourthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic4")
     End Sub
 
-    Private Sub OpenFifthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenFifthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic5")
     End Sub
 
-    Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ContactLink.LinkClicked
         ' This link-label handler takes HelpTopic6, so the later ordinal handler names run one
         ' behind their topic numbers.
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic6")
     End Sub
 
-    Private Sub OpenSixthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSixthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic7")
     End Sub
 
-    Private Sub OpenSeventhLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSeventhLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic8")
     End Sub
 
-    Private Sub RunStartupProgram(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RunStartupProgram(ByVal sender As Object, ByVal e As System.EventArgs) Handles WindowsMenuItem.Click
         ' If the updater file is missing, Shell raises an error that this line suppresses, so the
         ' click does nothing visible.
         On Error Resume Next
@@ -46,42 +46,42 @@ Partial Public Class frmPile
         Call Shell("" + Application.StartupPath + "\novoupd.exe", AppWinStyle.NormalFocus, False, -1)
     End Sub
 
-    Private Sub OpenBlankPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenBlankPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebMenuItem.Click
         JaldetiaTools.Project.Navigate2("")
     End Sub
 
-    Private Sub OpenEighthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenEighthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         JaldetiaTools.Project.Navigate2("http://vendor.example/Downloads/Demo_PileDrill.pile")
 
     End Sub
 
-    Private Sub OpenNinthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenNinthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
         JaldetiaTools.Project.Navigate2("http://vendor.example/Downloads/Demo_NailDrill.pile")
 
     End Sub
 
-    Private Sub OpenTenthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenTenthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles TutorialVideosMenuItem.Click
         JaldetiaTools.Project.Navigate2("http://www.vendor.example/help/Downloads/videos/2012-11-23_14-00-00-3point.wmv")
 
     End Sub
 
-    Private Sub ShowInfoMessage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowInfoMessage(ByVal sender As Object, ByVal e As System.EventArgs) Handles AppleMenuItem.Click
         MsgBox("About " & ReportPrinting.ReportState.SettingsAppName & ".", MsgBoxStyle.Information)
     End Sub
 
-    Private Sub OpenEleventhLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenEleventhLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles HomePageMenuItem.Click
         ' Errors are suppressed here. In the demo download handlers above, a failing Navigate2
         ' reaches the caller instead.
         On Error Resume Next
         JaldetiaTools.Project.Navigate2("http://www.supplier.example/index.php/the-news.html")
     End Sub
 
-    Private Sub OpenTwelfthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenTwelfthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
         On Error Resume Next
         JaldetiaTools.Project.Navigate2("http://www.vendor.example/ExcavationSupport.html")
     End Sub
 
-    Private Sub LaunchExternalLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LaunchExternalLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
         On Error Resume Next
         ' Process.Start with a URL hands it to the shell, which opens the default browser. The %20
         ' is an encoded space in the folder name.
@@ -89,7 +89,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OpenThirteenthLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenThirteenthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.Click
         On Error Resume Next
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic9")
 

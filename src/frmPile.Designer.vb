@@ -1546,7 +1546,7 @@ Partial Class frmPile
         Me.Controls.Add(Me.PageTabControl)
         Me.Controls.Add(Me.MainMenuBar)
         Me.Controls.Add(Me.PictureBox)
-        Me.HelpButton = True
+        MyBase.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MainMenuBar
         Me.MaximizeBox = False
@@ -1584,4 +1584,89 @@ Partial Class frmPile
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents ContactLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents PileGrid As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ResetLabel As System.Windows.Forms.Label
+    Friend WithEvents HeightLabel As System.Windows.Forms.Label
+    Friend WithEvents TypeLabel As System.Windows.Forms.Label
+    Friend WithEvents PileValueLabel As System.Windows.Forms.Label
+    Friend WithEvents PileNameLabel As System.Windows.Forms.Label
+    Friend WithEvents PileTitleLabel As System.Windows.Forms.Label
+    Friend WithEvents PrintLabel As System.Windows.Forms.Label
+    Friend WithEvents VolumeLabel As System.Windows.Forms.Label
+    Friend WithEvents LevelTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents TypeSelector As System.Windows.Forms.ComboBox
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents TotalLabel As System.Windows.Forms.Label
+    Friend WithEvents PileValueBox As System.Windows.Forms.TextBox
+    Friend WithEvents PileNameBox As System.Windows.Forms.TextBox
+    Friend WithEvents PileSelector As System.Windows.Forms.ComboBox
+    Friend WithEvents PileGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents DensityLabel As System.Windows.Forms.Label
+    Friend WithEvents UnitLabel As System.Windows.Forms.Label
+    Friend WithEvents WeightLabel As System.Windows.Forms.Label
+    Friend WithEvents IconList As System.Windows.Forms.ImageList
+    Friend WithEvents PileComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FirstLabel2 As System.Windows.Forms.Label
+    Friend WithEvents TenthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents EleventhLabel2 As System.Windows.Forms.Label
+    Friend WithEvents SecondCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ThirdCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstTabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents FirstTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents FirstCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents SixthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents SecondLabel2 As System.Windows.Forms.Label
+    Friend WithEvents SeventhLabel2 As System.Windows.Forms.Label
+    Friend WithEvents EighthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents NinthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents FifthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents FourthTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents ThirdLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ThirdTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents SecondTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents FourthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents MainMenuBar As System.Windows.Forms.MenuStrip
+    Friend WithEvents ThirdMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FifthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EighthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NinthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TenthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CalculateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TutorialVideosMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents SecondTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FourthTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SecondTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents ThirdTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents TwelfthLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusMessageLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusPositionLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusTimeLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents HelpLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox As System.Windows.Forms.PictureBox
 End Class

@@ -49,18 +49,18 @@ Partial Public Class frmPile
     Friend WithEvents mnuSolve As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpTopicsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExport As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmbDrainage As System.Windows.Forms.ComboBox
     Friend WithEvents txtt As System.Windows.Forms.TextBox
@@ -101,7 +101,7 @@ Partial Public Class frmPile
     Friend WithEvents tlbHelp As System.Windows.Forms.ToolStripButton
     Friend WithEvents mnuJobInfo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSoilLayers As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BearingCapacityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnDeleteSoilLayer As System.Windows.Forms.Button
     Friend WithEvents lnkHelp5 As System.Windows.Forms.Label
@@ -159,6 +159,149 @@ Partial Public Class frmPile
     ''' what is already there.
     ''' </summary>
     Private Const SrcCopyRop As Integer = 13369376
+    Private Const FINE As String = "fine"
+    Private Const COARSE As String = "coarse"
+    Private Const CON_CENTRIFUGAL As String = "centrifugal"
+    ' Pile modulus (kPa) set with the material: concrete, timber, steel.
+    Private Const I_1800 As Single = 25000000
+    Private Const I_1699R1 As Single = 10000000
+    Private Const I_1699R2 As Single = 200000000
+    Private Const DefaultDBAccessFileName As String = "Demo.pip"
+
+    Private ReadOnly Property ResStr_185() As String
+        Get
+            Return StringTable.StringLookup.GetString(185)
+        End Get
+    End Property
+
+    Private ReadOnly Property ResStr_187() As String
+        Get
+            Return StringTable.StringLookup.GetString(187)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Spare soil grid columns that f_LoadFromFile restores.
+    ''' </summary>
+    Private Enum vsfV2Columns
+        Fix = 16
+        Fictitious = 17
+        isStone = 18
+    End Enum
+#End Region
+
+#Region " Control Accessors"
+    Private Function GetPileGrid() As C1.Win.C1FlexGrid.C1FlexGrid
+        Return PileGrid
+    End Function
+
+    Private Function GetPictureBox() As System.Windows.Forms.PictureBox
+        Return PictureBox
+    End Function
+
+    Private Function GetStatusTimeLabel() As System.Windows.Forms.ToolStripStatusLabel
+        Return StatusTimeLabel
+    End Function
+
+    Private Function GetStatusMessageLabel() As System.Windows.Forms.ToolStripStatusLabel
+        Return StatusMessageLabel
+    End Function
+
+    Private Function GetPileComboBox() As System.Windows.Forms.ComboBox
+        Return PileComboBox
+    End Function
+
+    Private Function GetFirstCheckBox() As System.Windows.Forms.CheckBox
+        Return FirstCheckBox2
+    End Function
+
+    Private Function GetFirstTextBox() As System.Windows.Forms.TextBox
+        Return FirstTextBox2
+    End Function
+
+    Private Function GetSecondCheckBox() As System.Windows.Forms.CheckBox
+        Return SecondCheckBox2
+    End Function
+
+    Private Function GetThirdCheckBox() As System.Windows.Forms.CheckBox
+        Return ThirdCheckBox
+    End Function
+
+    Private Function GetSecondTextBox() As System.Windows.Forms.TextBox
+        Return SecondTextBox2
+    End Function
+
+    Private Function GetThirdTextBox() As System.Windows.Forms.TextBox
+        Return ThirdTextBox2
+    End Function
+
+    Private Function GetFourthTextBox() As System.Windows.Forms.TextBox
+        Return FourthTextBox2
+    End Function
+
+    Private Function GetPileNameBox() As System.Windows.Forms.TextBox
+        Return PileNameBox
+    End Function
+
+    Private Function GetPileValueBox() As System.Windows.Forms.TextBox
+        Return PileValueBox
+    End Function
+
+    Private Function GetPileSelector() As System.Windows.Forms.ComboBox
+        Return PileSelector
+    End Function
+
+    Private Function GetTypeSelector() As System.Windows.Forms.ComboBox
+        Return TypeSelector
+    End Function
+
+    Private Function GetLevelTrackBar() As System.Windows.Forms.TrackBar
+        Return LevelTrackBar
+    End Function
+
+    Private Function GetLevelLabel() As System.Windows.Forms.Label
+        Return LevelLabel
+    End Function
+
+    Private Function GetCountLabel() As System.Windows.Forms.Label
+        Return CountLabel
+    End Function
+
+    Private Function GetInfoLabel() As System.Windows.Forms.Label
+        Return InfoLabel
+    End Function
+
+    Private Function GetGroupBox1() As System.Windows.Forms.GroupBox
+        Return GroupBox1
+    End Function
+
+    Private Function GetPileGroup() As System.Windows.Forms.GroupBox
+        Return PileGroup
+    End Function
+
+    Private Function GetHelpLink() As System.Windows.Forms.LinkLabel
+        Return HelpLink
+    End Function
+
+    Private Function GetLabel7() As System.Windows.Forms.Label
+        Return Label7
+    End Function
+
+    Private Function LoadFactorTextBox() As System.Windows.Forms.TextBox
+        Return SixthTextBox
+    End Function
+
+    Private Function ConeAngleTextBox() As System.Windows.Forms.TextBox
+        Return ThirdTextBox2
+    End Function
+
+    Private Function TopRatioComboBox() As System.Windows.Forms.ComboBox
+        Return FirstComboBox
+    End Function
+
+    Private Function VerticalScrollBar() As System.Windows.Forms.Label
+        Return FirstLabel
+    End Function
 #End Region
 
 #Region " Class Level Variables"
@@ -193,6 +336,27 @@ Partial Public Class frmPile
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+    End Sub
+
+    Private Sub OnPrintClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FifthMenuItem2.Click
+        Dim document As New System.Drawing.Printing.PrintDocument
+        AddHandler document.PrintPage, Sub(s As Object, pe As System.Drawing.Printing.PrintPageEventArgs) _
+            ReportPrinting.ReportState.DrawReportPage("", ReportPrinting.ReportState.SettingsAppName, _
+            ReportPrinting.ReportState.CurrentProject.JobCode, ReportPrinting.ReportState.CurrentProject.JobTitle, "", _
+            _currentFileName, 1, pe)
+        Dim preview As New PrintPreviewDialog
+        preview.Document = document
+        preview.ShowDialog()
+    End Sub
+
+    Private Sub OnSetLanguageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
+        Dim cultureName As String = InputBox("Culture name (for example en-US):", ReportPrinting.ReportState.SettingsAppName, _
+            Threading.Thread.CurrentThread.CurrentCulture.Name)
+        If cultureName = "" Then Exit Sub
+        ' An unknown name throws here, before it is saved.
+        cultureName = New Globalization.CultureInfo(cultureName).Name
+        SaveSetting(ReportPrinting.ReportState.SettingsAppName, "SOFTWARE", "CULTUREINFO", cultureName)
+        ReportPrinting.ReportState.ApplyCulture()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -121,4 +121,31 @@ Public Class frmResults
 
         ReportPrinting.ReportState.CurrentProject.Export.ShowExportDialog(Me.BackColor, False)
     End Sub
+    Friend Function GetBearingGrid() As C1.Win.C1FlexGrid.C1FlexGrid
+        Return dgBearing
+    End Function
+
+    Friend Function GetSettlementGrid() As C1.Win.C1FlexGrid.C1FlexGrid
+        Return dgSettl
+    End Function
+
+    Friend Function GetPileChart() As C1.Win.C1Chart.C1Chart
+        Return chPile
+    End Function
+
+    Friend Function GetPallChart() As C1.Win.C1Chart.C1Chart
+        Return chPall
+    End Function
+
+    Friend Function GetSettlementChart() As C1.Win.C1Chart.C1Chart
+        Return chSettl
+    End Function
+
+    Friend Sub SetSettlementChart(ByVal chart As C1.Win.C1Chart.C1Chart)
+        chSettl = chart
+    End Sub
+
+    Friend Sub SetPallChart(ByVal chart As C1.Win.C1Chart.C1Chart)
+        chPall = chart
+    End Sub
 End Class

@@ -470,7 +470,7 @@ Partial Module AnalysisGlobals
             If Settings.Standard = ReportPrinting.ReportState.LevelCode.EndBearing Then
                 Dim totalStress As Single = Profile.StressAtDepth(WallHeight, False)
                 Dim effectiveStress As Single = Profile.StressAtDepth(WallHeight, True)
-                Dim limitedTotal As Single = Math.Min(Profile.StressAtDepth(WallHeight, True), BasePressure())
+                Dim limitedTotal As Single = Math.Min(Profile.StressAtDepth(WallHeight, False), BasePressure())
                 Dim limitedEffective As Single = Math.Min(Profile.StressAtDepth(WallHeight, True), BasePressure())
                 ' With UseMaximumPressure both stresses are capped at BasePressure.
                 If (UseMaximumPressure) Then

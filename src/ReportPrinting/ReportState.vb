@@ -18,6 +18,16 @@ Friend Module ReportState
     Public SettingsAppName As String = My.Application.Info.ProductName
     Public ReportCaption As String = My.Application.Info.Description
     Public IsLoaded As Boolean, IsInitialized As Boolean = True
+    Public PilePrefFolder As String
+
+    ''' <summary>
+    ''' Which capacity part a calculation computes; f_LoadFromFile maps 101 to the first entry of
+    ''' its combo box.
+    ''' </summary>
+    Enum LevelCode
+        EndBearing = 101
+        SkinFriction = 102
+    End Enum
 
     Sub DrawReportPage(ByVal caption As String, ByVal title As String, ByVal salesOrder As String, _
         ByVal description As String, ByVal qtyInstalled As String, ByVal outputFile As String, ByVal pageCount As _

@@ -1,0 +1,67 @@
+' Test helpers: start the program the way it starts itself, and answer the modal windows a job opens.
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Ui
+
+    ''' <summary>
+    ''' Builds the main window through the program's own start (MyApplication.OnCreateMainForm) and shows it.
+    ''' The window is never closed: closing it ends the process, as the program wants.
+    ''' </summary>
+    Friend Function StartProgram() As RalmeZa.frmPile
+        Dim app As New RalmeZa.My.MyApplication
+        Dim hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(RalmeZa.My.MyApplication).GetMethod("OnCreateMainForm", hidden).Invoke(app, Nothing)
+        Dim main As RalmeZa.frmPile = CType(GetType(RalmeZa.My.MyApplication).GetProperty("MainForm", hidden).GetValue(app), RalmeZa.frmPile)
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Runs the job while a timer hands each modal window that opens, in turn, to the next handler.
+    ''' </summary>
+    Friend Sub WithDialogs(ByVal job As Action, ByVal ParamArray handlers As Action(Of Form)())
+        Dim seen As New List(Of Form)
+        Dim nextHandler As Integer = 0
+        Dim timer As New Timer With {.Interval = 150}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) AndAlso nextHandler < handlers.Length Then
+                                           seen.Add(f)
+                                           nextHandler += 1
+                                           handlers(nextHandler - 1)(f)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            job()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Assert.Equal(handlers.Length, nextHandler)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the button with this text on the window (a message box's Yes, No, OK or Cancel).
+    ''' </summary>
+    Friend Function Press(ByVal text As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim b As Button = FindAll(Of Button)(f).First(Function(x) x.Text.Replace("&", "") = text)
+                   b.PerformClick()
+               End Sub
+    End Function
+
+    Friend Function FindAll(Of T As Control)(ByVal parent As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T Then found.Add(CType(c, T))
+            found.AddRange(FindAll(Of T)(c))
+        Next
+        Return found
+    End Function
+End Module
