@@ -103,9 +103,9 @@ Partial Public Class frmPile
             ' Rows with an empty column 1 are skipped, and rows whose column 2 matches neither
             ' prefix keep whatever image they had.
             If GetPileGrid.Rows(i).Item(1) Is Nothing = False Then
-                If GetPileGrid.Rows(i).Item(2).ToString.ToLower.StartsWith(FINE) = True Then
+                If Convert.ToString(GetPileGrid.Rows(i).Item(2)).ToLower.StartsWith(FINE) = True Then
                     GetPileGrid.SetCellImage(i, 1, My.Resources.Fine_Grained_Soil)
-                ElseIf GetPileGrid.Rows(i).Item(2).ToString.ToLower.StartsWith(COARSE) = True Then
+                ElseIf Convert.ToString(GetPileGrid.Rows(i).Item(2)).ToLower.StartsWith(COARSE) = True Then
                     GetPileGrid.SetCellImage(i, 1, My.Resources.Coarse_Grained_Soil)
                 End If
             End If

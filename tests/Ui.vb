@@ -20,6 +20,29 @@ Friend Module Ui
     End Function
 
     ''' <summary>
+    ''' A main window of its own for one test, shown so that its Load handler runs.
+    ''' </summary>
+    Friend Function NewWindow() As RalmeZa.frmPile
+        Dim main As New RalmeZa.frmPile
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Types text into a cell of the grid the way a user does: edit the cell, then leave it.
+    ''' </summary>
+    Friend Sub Type(ByVal grid As C1.Win.C1FlexGrid.C1FlexGrid, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+        Dim view As DataGridView = grid.Controls.OfType(Of DataGridView)().First()
+        view.CurrentCell = view.Rows(row).Cells(col)
+        view.BeginEdit(True)
+        view.EditingControl.Text = text
+        view.NotifyCurrentCellDirty(True)
+        view.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
     ''' Runs the job while a timer hands each modal window that opens, in turn, to the next handler.
     ''' </summary>
     Friend Sub WithDialogs(ByVal job As Action, ByVal ParamArray handlers As Action(Of Form)())
@@ -28,10 +51,11 @@ Friend Module Ui
         Dim timer As New Timer With {.Interval = 150}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) AndAlso nextHandler < handlers.Length Then
+                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
                                            seen.Add(f)
                                            nextHandler += 1
-                                           handlers(nextHandler - 1)(f)
+                                           ' A window no handler expects is closed, and the count below fails.
+                                           If nextHandler > handlers.Length Then f.Close() Else handlers(nextHandler - 1)(f)
                                            Exit For
                                        End If
                                    Next
@@ -53,6 +77,16 @@ Friend Module Ui
         Return Sub(f As Form)
                    Dim b As Button = FindAll(Of Button)(f).First(Function(x) x.Text.Replace("&", "") = text)
                    b.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Hands the text of a message box to the reader, then presses its first button.
+    ''' </summary>
+    Friend Function Read(ByVal reader As Action(Of String)) As Action(Of Form)
+        Return Sub(f As Form)
+                   reader(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                   FindAll(Of Button)(f).First().PerformClick()
                End Sub
     End Function
 
