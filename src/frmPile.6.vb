@@ -50,8 +50,8 @@ Partial Public Class frmPile
     Private Sub UpdateTotalLabel()
 
 
-        If GetPileGrid().Rows(GetPileGrid().Row)(25) IsNot Nothing Then
-            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
+        If Convert.ToString(GetPileGrid().Rows(GetPileGrid().Row)(25)) <> "" Then
+            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(Val(GetPileGrid().Rows(GetPileGrid().Row)(26))), CType(SecondComboBox().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
         End If
 
     End Sub

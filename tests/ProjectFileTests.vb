@@ -33,4 +33,163 @@ Public Class ProjectFileTests
         Assert.True(blue > 50, "blue pixels: " & blue)
         main.Hide()
     End Sub
+    Private Shared Function TempFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ralmeza-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' The soil layers as text: columns 1 to 15 of each data row.
+    ''' </summary>
+    Private Shared Function Layers(ByVal main As RalmeZa.frmPile) As String
+        Dim text As String = ""
+        For r As Integer = 1 To main.PileGrid.Rows.Count - 1
+            If main.PileGrid.Rows(r)(1) Is Nothing Then Continue For
+            For c As Integer = 1 To 15
+                text &= Convert.ToString(main.PileGrid.Rows(r)(c)) & ","
+            Next
+            text &= "|"
+        Next
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub SaveThenOpenRestoresTheInputsAndLayers()
+        Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
+        main.SecondCheckBox.Checked = True
+        main.FifthTextBox.Text = "3"
+        main.FirstCheckBox.Checked = True
+        main.SixthTextBox.Text = "1.5"
+        main.SecondCheckBox2.Checked = False
+        main.ThirdCheckBox.Checked = False
+        main.SecondTextBox2.Text = "900"
+        main.ThirdTextBox2.Text = "300"
+        main.FourthTextBox2.Text = "25"
+        main.EleventhTextBox.Text = "2.5"
+        main.TenthTextBox.Text = "3"
+        main.SecondComboBox.SelectedIndex = 1
+        main.PileComboBox.SelectedIndex = 1
+        main.ThirdTextBox.Text = "24"
+        main.FourthTextBox.Text = "30000000"
+        Dim boxes As Control() = {main.FirstTextBox, main.SecondTextBox, main.ThirdTextBox, main.FourthTextBox, main.FifthTextBox,
+            main.SixthTextBox, main.SeventhTextBox, main.EighthTextBox, main.TenthTextBox, main.EleventhTextBox,
+            main.SecondTextBox2, main.ThirdTextBox2, main.FourthTextBox2}
+        Dim before As Double() = boxes.Select(Function(b) Val(b.Text)).ToArray()
+        Dim soil As String = Layers(main)
+        Dim file As String = IO.Path.Combine(TempFolder(), "job.pip")
+        main.StatusMessageLabel.Text = ""
+        Ui.WithDialogs(Sub() main.ToolStripButton4.PerformClick(), Ui.ChooseFile(file))
+        Assert.True(IO.File.Exists(file))
+        Assert.Equal(file, main.StatusMessageLabel.Text)
+        ' Start again from nothing, then open the file.
+        Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Yes"))
+        Assert.Equal("", main.FirstTextBox.Text)
+        Ui.WithDialogs(Sub() main.ToolStripButton3.PerformClick(), Ui.ChooseFile(file))
+        Assert.Equal(before, boxes.Select(Function(b) Val(b.Text)).ToArray())
+        Assert.True(main.SecondCheckBox.Checked)
+        Assert.True(main.FirstCheckBox.Checked)
+        Assert.False(main.SecondCheckBox2.Checked)
+        Assert.False(main.ThirdCheckBox.Checked)
+        Assert.Equal(1, main.SecondComboBox.SelectedIndex)
+        Assert.Equal(1, main.PileComboBox.SelectedIndex)
+        Assert.Equal(0, main.ThirdComboBox.SelectedIndex)
+        Assert.Equal(0, main.FirstComboBox.SelectedIndex)
+        Assert.Equal(soil, Layers(main))
+        Assert.Equal("Test job", ReportPrinting.ReportState.CurrentProject.JobTitle)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndOpenErrorPaths()
+        Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
+        main.StatusMessageLabel.Text = ""
+        Ui.WithDialogs(Sub() main.ToolStripButton4.PerformClick(), Ui.ChooseFile(Nothing))
+        Assert.Equal("", main.StatusMessageLabel.Text)
+        Assert.False(New EarthPressure.AnalysisGlobals.WallAnalysis().OpenProject(IO.Path.Combine(TempFolder(), "missing.pip")))
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub NewJobInformationReachesTheFile()
+        Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
+        Ui.WithDialogs(Sub() main.ToolStripButton2.PerformClick(), Ui.Press("No"),
+                       Sub(f As Form)
+                           Ui.FindAll(Of TextBox)(f).First(Function(t) t.Name = "txtJobTitle").Text = "Harbour wall"
+                           Ui.FindAll(Of TextBox)(f).First(Function(t) t.Name = "txtClient").Text = "Port authority"
+                           Ui.Press("OK")(f)
+                       End Sub)
+        Dim file As String = IO.Path.Combine(TempFolder(), "new.pip")
+        main.StatusMessageLabel.Text = ""
+        Ui.WithDialogs(Sub() main.ToolStripButton4.PerformClick(), Ui.ChooseFile(file))
+        Dim saved As String = IO.File.ReadAllText(file)
+        Assert.Contains("<JobTitle>Harbour wall</JobTitle>", saved)
+        Assert.Contains("<Client>Port authority</Client>", saved)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub TheTrialStartOpensTheDemoJob()
+        Dim demo As String = IO.Path.Combine(Application.StartupPath, "Demo.pip")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Demo.pip"), demo, True)
+        Try
+            Dim main As RalmeZa.frmPile = Ui.NewWindow()
+            Assert.Equal("Demo pile", ReportPrinting.ReportState.CurrentProject.JobTitle)
+            Assert.Equal("Demo client", ReportPrinting.ReportState.CurrentProject.Client)
+            Assert.Equal({"Fill", "Sand", "Gravel"}, {1, 2, 3}.Select(Function(r) CStr(main.PileGrid.Rows(r)(1))).ToArray())
+            main.Hide()
+        Finally
+            IO.File.Delete(demo)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheSoilGridIntoTheChosenFolder()
+        Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
+        Dim folder As String = TempFolder()
+        Ui.WithDialogs(Sub() main.ToolStripMenuItem8.PerformClick(),
+                       Sub(f As Form)
+                           Ui.FindAll(Of TextBox)(f).First(Function(t) t.Name = "txtFolder").Text = folder
+                           Ui.Press("Export")(f)
+                       End Sub)
+        Dim lines As String() = IO.File.ReadAllLines(IO.Path.Combine(folder, "Soil Properties.xls"))
+        Assert.Equal(3, lines.Length)
+        Assert.Contains("Sand" & vbTab & "5", lines(1))
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ResultsWindowExportsPrintsAndEnlargesCharts()
+        Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
+        Dim folder As String = TempFolder()
+        Dim excel As String = IO.Path.Combine(TempFolder(), "bearing.xls")
+        Dim chartParent As String = "", chartSize, sizeBack, sizeShown As Size
+        Ui.WithDialogs(Sub() main.ToolStripButton5.PerformClick(),
+                       Sub(f As Form)
+                           Dim results As RalmeZa.frmResults = CType(f, RalmeZa.frmResults)
+                           Ui.WithDialogs(Sub() results.btnSaveExcel.PerformClick(), Ui.ChooseFile(excel), Ui.Press("OK"))
+                           Ui.WithDialogs(Sub() results.ToolStripButton1.PerformClick(),
+                                          Sub(d As Form)
+                                              Ui.FindAll(Of TextBox)(d).First(Function(t) t.Name = "txtFolder").Text = folder
+                                              Ui.Press("Export")(d)
+                                          End Sub)
+                           Ui.WithDialogs(Sub() results.btnPrint.PerformClick(), Ui.Press("OK"), Sub(d As Form) d.Close())
+                           chartSize = results.chPile.Size
+                           Ui.WithDialogs(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(results.chPile, {EventArgs.Empty}),
+                                          Sub(d As Form)
+                                              sizeShown = results.chPile.Size
+                                              d.Close()
+                                          End Sub)
+                           chartParent = results.chPile.Parent.Name
+                           sizeBack = results.chPile.Size
+                           f.Close()
+                       End Sub)
+        ' The bearing table: its header row and one row a depth step.
+        Assert.Equal(1 + 10, IO.File.ReadAllLines(excel).Length)
+        Assert.Equal(5, IO.Directory.GetFiles(folder).Length)
+        Assert.True(sizeShown.Width > chartSize.Width)
+        Assert.Equal(chartSize, sizeBack)
+        Assert.Equal("TabPage1", chartParent)
+        main.Hide()
+    End Sub
 End Class

@@ -46,7 +46,8 @@ Friend Module Ui
     ''' Runs the job while a timer hands each modal window that opens, in turn, to the next handler.
     ''' </summary>
     Friend Sub WithDialogs(ByVal job As Action, ByVal ParamArray handlers As Action(Of Form)())
-        Dim seen As New List(Of Form)
+        ' Windows already open (an outer dialog among them) are not the job's.
+        Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim nextHandler As Integer = 0
         Dim timer As New Timer With {.Interval = 150}
         AddHandler timer.Tick, Sub()
@@ -55,7 +56,10 @@ Friend Module Ui
                                            seen.Add(f)
                                            nextHandler += 1
                                            ' A window no handler expects is closed, and the count below fails.
+                                           ' The timer rests while a handler runs, which may open windows of its own.
+                                           timer.Stop()
                                            If nextHandler > handlers.Length Then f.Close() Else handlers(nextHandler - 1)(f)
+                                           timer.Start()
                                            Exit For
                                        End If
                                    Next
@@ -87,6 +91,17 @@ Friend Module Ui
         Return Sub(f As Form)
                    reader(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
                    FindAll(Of Button)(f).First().PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Answers a file dialog with this path (Cancel when it is Nothing).
+    ''' </summary>
+    Friend Function ChooseFile(ByVal path As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   If path Is Nothing Then Press("Cancel")(f) : Return
+                   FindAll(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   FindAll(Of Button)(f).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
                End Sub
     End Function
 
