@@ -317,7 +317,7 @@ Partial Public Class frmPile
 
     Private Sub menuOutputProperties_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ThirdMenuItem2.Click
         Try
-            ReportPrinting.ReportState.ReportOptions.Project.EditProjectInfo(False, False, True, False)
+            ReportPrinting.ReportState.CurrentProject.EditProjectInfo(False, False, True, False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try

@@ -119,12 +119,19 @@ Public Class ProjectFileTests
                            Ui.FindAll(Of TextBox)(f).First(Function(t) t.Name = "txtClient").Text = "Port authority"
                            Ui.Press("OK")(f)
                        End Sub)
+        ' File -> Job Info edits the same job.
+        Ui.WithDialogs(Sub() main.ThirdMenuItem2.PerformClick(),
+                       Sub(f As Form)
+                           Ui.FindAll(Of TextBox)(f).First(Function(t) t.Name = "txtJobCode").Text = "J-7"
+                           Ui.Press("OK")(f)
+                       End Sub)
         Dim file As String = IO.Path.Combine(TempFolder(), "new.pip")
         main.StatusMessageLabel.Text = ""
         Ui.WithDialogs(Sub() main.ToolStripButton4.PerformClick(), Ui.ChooseFile(file))
         Dim saved As String = IO.File.ReadAllText(file)
         Assert.Contains("<JobTitle>Harbour wall</JobTitle>", saved)
         Assert.Contains("<Client>Port authority</Client>", saved)
+        Assert.Contains("<JobCode>J-7</JobCode>", saved)
         main.Hide()
     End Sub
 
