@@ -279,7 +279,7 @@ Partial Public Class frmPile
                 If Me.GetPileGrid().Rows(i)(1) IsNot Nothing Then
                     iDepth = Val(Me.GetPileGrid().Rows(i)(2).ToString)
                     If Me.GetPileGrid().Rows(i)(1) IsNot Nothing Then
-                        ' The label sits 3 px inside the top-left of its layer, with ft in Feet
+                        ' The label sits 3 px inside the top-left of its layer, with ft in Imperial
                         ' mode and m otherwise.
                         g.DrawString(Me.GetPileGrid().Rows(i)(1).ToString.ToUpper & ", " & iDepth & ", " & IIf(EarthPressure.AnalysisGlobals.Units = EarthPressure.AnalysisGlobals.CalculationMode.Imperial, "ft", "m") & "", New Drawing.Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Pixel), Brushes.DarkRed, xStart + 3, iGround + iDepthSum * scaleFactor + 3)
                     End If
