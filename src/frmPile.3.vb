@@ -120,12 +120,12 @@ Partial Public Class frmPile
         ReportState.PrintItems = New SoilProperties(CInt(Val(NinthTextBox.Text))) {}
         ReportState.ReportRows = New List(Of SoilLayer)
         Dim tkNewItem As SoilLayer
-        ' Rows with zero in this column are skipped, so LayerNumber can have gaps.
+        ' Rows with zero in this column are skipped; LayerNumber counts only the layers kept.
         For i = 1 To GetPileGrid.Rows.Count - 1 'Layer depth should be ordered with asending order
             If Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14892))) = 0 Then Continue For
             tkNewItem = New SoilLayer
             With tkNewItem
-                .LayerNumber = i 'grid row no
+                .LayerNumber = ReportState.ReportRows.Count + 1 'position in the layer list
                 .LayerName = GetPileGrid.Rows(i)(1)
                 .WeightFactor = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14814)))
                 .SoilGroup = Val(GetPileGrid.Rows(i)(StringTable.StringLookup.GetString(14820)))

@@ -20,7 +20,9 @@ Partial Public Class frmPile
             GetPileGroup().Visible = False
 
 
+            Dim level As Double = Val(GetPileGrid().Rows(GetPileGrid().Row)(31).ToString)
             GetPileNameBox().Text = CStr(GetPileGrid().Rows(GetPileGrid().Row)(20))
+            GetPileValueBox().Text = CStr(GetPileGrid().Rows(GetPileGrid().Row)(22))
             GetTypeSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(30))
             GetPileSelector().SelectedIndex = CInt(GetPileGrid().Rows(GetPileGrid().Row)(28))
 
@@ -36,7 +38,7 @@ Partial Public Class frmPile
 
             ' The grid keeps the level in tenths-free units and the bar holds ten times it, e.g.
             ' "7.5" gives 75; SyncTrackBarValue divides back.
-            GetLevelTrackBar().Value = Val(GetPileGrid().Rows(GetPileGrid().Row)(31).ToString) * 10
+            GetLevelTrackBar().Value = level * 10
 
         Else
             GetGroupBox1().Visible = False

@@ -114,11 +114,17 @@ Public Class CalculationTests
         Assert.True(main.PileGroup.Visible)
         Assert.StartsWith("Area = ", main.InfoLabel.Text)
         main.PileNameBox.Text = ""
+        main.PileSelector.SelectedIndex = 1
+        ' The pile row's own level and value, as a file holds them: selecting the row keeps and shows them.
+        grid.Rows(1)(31) = "6.5"
+        grid.Rows(1)(22) = "2.2"
         grid.Row = 1
         Assert.Equal("12", main.PileNameBox.Text)
         Assert.Equal(2, main.PileSelector.SelectedIndex)
         Assert.Equal(3, main.TypeSelector.SelectedIndex)
-        Assert.Equal(70, main.LevelTrackBar.Value)
+        Assert.Equal(65, main.LevelTrackBar.Value)
+        Assert.Equal("6.5", grid.Rows(1)(31))
+        Assert.Equal("2.2", main.PileValueBox.Text)
         main.Hide()
     End Sub
 
@@ -151,6 +157,26 @@ Public Class CalculationTests
         Assert.Equal(3, pileSeries)
         Assert.Equal(2, zonesPall)
         Assert.Equal(1, zonesSettl)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub CalculateSkipsALayerWithoutThickness()
+        Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
+        Dim grid As C1FlexGrid = main.PileGrid
+        ' The middle layer's thickness is not a number; the third layer follows it at 5 to 15 m.
+        Ui.Type(grid, 2, 2, "abc")
+        For Each c As Integer In {1, 2, 3, 7, 8, 9, 10, 11, 12, 13, 14, 15}
+            Ui.Type(grid, 3, c, If(c = 2, "10", CStr(grid.Rows(2)(c))))
+        Next
+        Dim bearingRows As Integer
+        Ui.WithDialogs(Sub() main.ToolStripButton5.PerformClick(),
+                       Sub(f As Form)
+                           bearingRows = CType(f, RalmeZa.frmResults).dgBearing.Rows.Count
+                           f.Close()
+                       End Sub)
+        Assert.Equal(1 + 10, bearingRows)
+        Assert.Equal(2, ReportPrinting.ReportState.ReportRows.Count)
         main.Hide()
     End Sub
 

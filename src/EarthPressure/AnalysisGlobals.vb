@@ -493,9 +493,8 @@ Partial Module AnalysisGlobals
                     layer.EarthPressure = Areas().BottomArea * factorSquared * effectiveStress * Coefficients.ReactionModulus(layer.FrictionAngle, WallCondition)
                 End If
             End If
-            ' SoilLayer is a class, so the list already holds this same object. This store is
-            ' harmless only while LayerNumber is the layer's 1-based position in Profile.Layers;
-            ' otherwise it puts this layer into another slot.
+            ' SoilLayer is a class, so the list already holds this same object; LayerNumber is
+            ' the layer's 1-based position in Profile.Layers.
             Profile.Layers(layer.LayerNumber - 1) = layer
             ' baseLoad is stored per AlongSpacing for ComputePressures.
             baseLoad = layer.EarthPressure / Spacing.AlongSpacing
