@@ -29,6 +29,8 @@ Partial Public Class frmPile
             Me.SecondTextBox().Text = .Section.TopWidth
             Me.LoadFactorTextBox().Text = .LoadFactor
             Me.FirstCheckBox().Checked = .Settings.Parameters.UseLateralLimit
+            Me.GetFirstCheckBox().Checked = .Settings.Parameters.UseInclination
+            Me.GetFirstTextBox().Text = .Section.Cover * 100
             Me.SeventhTextBox().Text = .Settings.Parameters.FirstFactor
             Me.EighthTextBox().Text = .Settings.Parameters.SecondFactor
             Me.NinthTextBox().Text = ""

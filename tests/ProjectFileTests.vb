@@ -72,7 +72,9 @@ Public Class ProjectFileTests
         main.PileComboBox.SelectedIndex = 1
         main.ThirdTextBox.Text = "24"
         main.FourthTextBox.Text = "30000000"
-        Dim boxes As Control() = {main.FirstTextBox, main.SecondTextBox, main.ThirdTextBox, main.FourthTextBox, main.FifthTextBox,
+        main.FirstCheckBox2.Checked = True
+        main.FirstTextBox2.Text = "40"
+        Dim boxes As Control() = {main.FirstTextBox2, main.FirstTextBox, main.SecondTextBox, main.ThirdTextBox, main.FourthTextBox, main.FifthTextBox,
             main.SixthTextBox, main.SeventhTextBox, main.EighthTextBox, main.TenthTextBox, main.EleventhTextBox,
             main.SecondTextBox2, main.ThirdTextBox2, main.FourthTextBox2}
         Dim before As Double() = boxes.Select(Function(b) Val(b.Text)).ToArray()
@@ -85,10 +87,13 @@ Public Class ProjectFileTests
         ' Start again from nothing, then open the file.
         Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Yes"))
         Assert.Equal("", main.FirstTextBox.Text)
+        main.FirstCheckBox2.Checked = False
+        main.FirstTextBox2.Text = ""
         Ui.WithDialogs(Sub() main.ToolStripButton3.PerformClick(), Ui.ChooseFile(file))
         Assert.Equal(before, boxes.Select(Function(b) Val(b.Text)).ToArray())
         Assert.True(main.SecondCheckBox.Checked)
         Assert.True(main.FirstCheckBox.Checked)
+        Assert.True(main.FirstCheckBox2.Checked)
         Assert.False(main.SecondCheckBox2.Checked)
         Assert.False(main.ThirdCheckBox.Checked)
         Assert.Equal(1, main.SecondComboBox.SelectedIndex)
