@@ -343,7 +343,7 @@ Partial Public Class frmPile
         AddHandler document.PrintPage, Sub(s As Object, pe As System.Drawing.Printing.PrintPageEventArgs) _
             ReportPrinting.ReportState.DrawReportPage("", ReportPrinting.ReportState.SettingsAppName, _
             ReportPrinting.ReportState.CurrentProject.JobCode, ReportPrinting.ReportState.CurrentProject.JobTitle, "", _
-            _currentFileName, 1, pe)
+            Me.GetStatusMessageLabel().Text, 1, pe)
         Dim preview As New PrintPreviewDialog
         preview.Document = document
         preview.ShowDialog()
@@ -353,10 +353,14 @@ Partial Public Class frmPile
         Dim cultureName As String = InputBox("Culture name (for example en-US):", ReportPrinting.ReportState.SettingsAppName, _
             Threading.Thread.CurrentThread.CurrentCulture.Name)
         If cultureName = "" Then Exit Sub
-        ' An unknown name throws here, before it is saved.
-        cultureName = New Globalization.CultureInfo(cultureName).Name
-        SaveSetting(ReportPrinting.ReportState.SettingsAppName, "SOFTWARE", "CULTUREINFO", cultureName)
-        ReportPrinting.ReportState.ApplyCulture()
+        Try
+            ' An unknown name throws here, before it is saved.
+            cultureName = New Globalization.CultureInfo(cultureName).Name
+            SaveSetting(ReportPrinting.ReportState.SettingsAppName, "SOFTWARE", "CULTUREINFO", cultureName)
+            ReportPrinting.ReportState.ApplyCulture()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information)
+        End Try
     End Sub
 
     'Form overrides dispose to clean up the component list.

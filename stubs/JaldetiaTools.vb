@@ -145,7 +145,7 @@ Namespace JaldetiaTools
 
         Public Shared Sub Navigate2(ByVal url As String)
             If url = "" Then url = "about:blank"
-            Process.Start(url)
+            Process.Start(New ProcessStartInfo("xdg-open", url) With {.UseShellExecute = False})
         End Sub
 
         ' Shows the licence state; every key typed is refused and the state stays unlicensed.

@@ -65,6 +65,37 @@ Public Class HelpAndLicenceTests
         Assert.Equal("de-DE", Threading.Thread.CurrentThread.CurrentCulture.Name)
         Ui.WithDialogs(Sub() main.OptionsMenuItem.PerformClick(), answer("en-US"))
         Assert.Equal("EN", ReportPrinting.ReportState.LanguageCode)
+        ' An unknown name is reported; nothing is saved and the culture stays.
+        Dim message As String = ""
+        Ui.WithDialogs(Sub() main.OptionsMenuItem.PerformClick(), answer("xx-bad"), Ui.Read(Sub(t) message = t))
+        Assert.NotEqual("", message)
+        Assert.Equal("en-US", GetSetting(ReportPrinting.ReportState.SettingsAppName, "SOFTWARE", "CULTUREINFO", ""))
+        Assert.Equal("en-US", Threading.Thread.CurrentThread.CurrentCulture.Name)
+        main.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub WebLinksAreHandedToXdgOpen()
+        Dim main As RalmeZa.frmPile = Ui.NewWindow()
+        ' An xdg-open on PATH that records the URL it is given.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ralmeza-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim record As String = IO.Path.Combine(folder, "url.txt")
+        Dim script As String = IO.Path.Combine(folder, "xdg-open")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf %s ""$1"" > """ & record & """" & vbLf)
+        Shell("chmod +x """ & script & """", AppWinStyle.Hide, True)
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+        Try
+            main.TutorialVideosMenuItem.PerformClick()
+            For i As Integer = 1 To 50
+                If IO.File.Exists(record) AndAlso IO.File.ReadAllText(record) <> "" Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+        Assert.Equal("http://www.vendor.example/help/Downloads/videos/2012-11-23_14-00-00-3point.wmv", IO.File.ReadAllText(record))
         main.Hide()
     End Sub
 
