@@ -114,7 +114,9 @@ Partial Public Class frmPile
 
     Private Sub OnGridCellChanged(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.CellChanged
         If e.Col = 3 Then
-            Me.subPaintSchem(GetPictureBox.CreateGraphics)
+            Dim schematic As Graphics = GetPictureBox.CreateGraphics
+            Me.subPaintSchem(schematic)
+            schematic.Dispose()
         End If
         If e.Col = 2 Then ' THE SOIL RELATIVE DENSITY SHOULD BE COPIED UNDER THE REFUSAL IF ANY: PLEASE NOTE THAT REFUSAL IS ALLOWED LIKE SOFT SOIL/VERY DENSE SOIL
 
@@ -126,7 +128,9 @@ Partial Public Class frmPile
                 ' The bottom of a layer is the bottom of the one above plus its own thickness.
                 GetPileGrid.Rows(e.Row)(5) = Val(GetPileGrid.Rows(e.Row - 1)(5)) + Val(GetPileGrid.Rows(e.Row)(2))
             End If
-            Me.subPaintSchem(GetPictureBox.CreateGraphics)
+            Dim schematic As Graphics = GetPictureBox.CreateGraphics
+            Me.subPaintSchem(schematic)
+            schematic.Dispose()
         End If
         If e.Col = 6 Then
             GetPileNameBox.Text = GetPileGrid.Rows(e.Row)(6)

@@ -116,8 +116,9 @@ Partial Public Class frmPile
         Dim QStep As Single = (D2 - D1) / Val(NinthTextBox.Text)
 
         ' A VB array bound is the upper index, so this holds steps + 1 entries. That matches the
-        ' depths from D1 to D2 inclusive, e.g. 101 entries for 100 steps.
-        ReportState.PrintItems = New SoilProperties(CInt(Val(NinthTextBox.Text))) {}
+        ' depths from D1 to D2 inclusive, e.g. 101 entries for 100 steps. Equal depths give one
+        ' entry, at that depth.
+        ReportState.PrintItems = New SoilProperties(IIf(QStep = 0, 0, CInt(Val(NinthTextBox.Text)))) {}
         ReportState.ReportRows = New List(Of SoilLayer)
         Dim tkNewItem As SoilLayer
         ' Rows with zero in this column are skipped; LayerNumber counts only the layers kept.
@@ -194,8 +195,8 @@ Partial Public Class frmPile
         End With
         Dim iCount As Integer = -1
         ' The extra half step absorbs Single rounding so the final depth D2 is still reached. With
-        ' 0 to 10 by 0.1, iCount runs 0 to 100.
-        For CurrentY As Single = D1 To D2 + QStep / 2 Step QStep
+        ' 0 to 10 by 0.1, iCount runs 0 to 100. Equal depths step by 1, so the loop runs once.
+        For CurrentY As Single = D1 To D2 + QStep / 2 Step IIf(QStep = 0, 1, QStep)
             iCount += 1
             ' WallHeight is set on the type, not the instance, and it is set before each read of
             ' the values at this depth.

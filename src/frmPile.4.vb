@@ -76,6 +76,7 @@ Partial Public Class frmPile
                 End If
 
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -300,6 +301,7 @@ Partial Public Class frmPile
                 End If
 
                 frmTables.ShowDialog()
+                frmTables.Dispose()
             End With
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -345,7 +347,9 @@ Partial Public Class frmPile
         ' leaves the toggle itself applied.
         On Error Resume Next
         'Preset the graphics scale
-        Me.subPaintSchem(Me.GetPictureBox().CreateGraphics)
+        Dim schematic As Graphics = Me.GetPictureBox().CreateGraphics
+        Me.subPaintSchem(schematic)
+        schematic.Dispose()
     End Sub
     Private Sub ResetInputs() Handles NinthMenuItem.Click
         ' When defaults are already marked as applied, nothing is asked and nothing changes.

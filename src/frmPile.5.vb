@@ -209,7 +209,9 @@ Partial Public Class frmPile
                 ' The hatched fill runs from the water level down to the bottom of the last layer.
                 g.FillRectangle(myBrush, New Rectangle(xStart, iGround + (Val(Me.FifthTextBox().Text) * scaleFactor), xWidth, (iTotalDepth - Val(Me.FifthTextBox().Text)) * scaleFactor))
                 g.DrawLine(p, xStart, rPileDepth, xWidth, rPileDepth)
+                p.Dispose()
             End If
+            myBrush.Dispose()
 
 
             'draw elevations
@@ -228,7 +230,9 @@ Partial Public Class frmPile
                     End If
 
                     ' Layers are stacked from the running sum of thicknesses above them.
-                    g.FillRectangle(New SolidBrush(cColor), New Rectangle(xStart, iGround + (iDepthSum * scaleFactor), xWidth, (iDepth * scaleFactor)))
+                    Using layerBrush As New SolidBrush(cColor)
+                        g.FillRectangle(layerBrush, New Rectangle(xStart, iGround + (iDepthSum * scaleFactor), xWidth, (iDepth * scaleFactor)))
+                    End Using
                     iDepthSum += iDepth
                 End If
             Next
@@ -283,7 +287,9 @@ Partial Public Class frmPile
                     If Me.GetPileGrid().Rows(i)(1) IsNot Nothing Then
                         ' The label sits 3 px inside the top-left of its layer, with ft in Imperial
                         ' mode and m otherwise.
-                        g.DrawString(Me.GetPileGrid().Rows(i)(1).ToString.ToUpper & ", " & iDepth & ", " & IIf(EarthPressure.AnalysisGlobals.Units = EarthPressure.AnalysisGlobals.CalculationMode.Imperial, "ft", "m") & "", New Drawing.Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Pixel), Brushes.DarkRed, xStart + 3, iGround + iDepthSum * scaleFactor + 3)
+                        Using labelFont As New Drawing.Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Pixel)
+                            g.DrawString(Me.GetPileGrid().Rows(i)(1).ToString.ToUpper & ", " & iDepth & ", " & IIf(EarthPressure.AnalysisGlobals.Units = EarthPressure.AnalysisGlobals.CalculationMode.Imperial, "ft", "m") & "", labelFont, Brushes.DarkRed, xStart + 3, iGround + iDepthSum * scaleFactor + 3)
+                        End Using
                     End If
 
 
@@ -297,12 +303,16 @@ Partial Public Class frmPile
 
     Private Sub HScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Drawing through CreateGraphics is not kept, so the next Paint draws over it.
-        subPaintSchem(Me.GetPictureBox().CreateGraphics)
+        Dim schematic As Graphics = Me.GetPictureBox().CreateGraphics
+        subPaintSchem(schematic)
+        schematic.Dispose()
     End Sub
 
     Private Sub Schematic_Redraw(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTextBox.TextChanged, SecondTextBox.TextChanged, EighthTextBox.TextChanged, FifthTextBox.TextChanged, SixthTextBox.TextChanged
         On Error Resume Next
-        subPaintSchem(Me.GetPictureBox().CreateGraphics)
+        Dim schematic As Graphics = Me.GetPictureBox().CreateGraphics
+        subPaintSchem(schematic)
+        schematic.Dispose()
     End Sub
 
 #End Region

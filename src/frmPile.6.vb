@@ -220,12 +220,16 @@ Partial Public Class frmPile
                 F.Height = GetPictureBox().Height + 20
                 .ShowDialog()
 
+                ' The image holds the file open until it is disposed.
+                .BackgroundImage.Dispose()
                 .Dispose()
 
             End With
             F = Nothing
 
         Catch ex As Exception
+            ' A failed capture leaves the link hidden.
+            GetHelpLink().Visible = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, ReportState.SettingsAppName)
         End Try
     End Sub
@@ -254,7 +258,7 @@ Partial Public Class frmPile
     End Sub
 
     ''' <summary>
-    ''' All errors are swallowed, so callers only notice a failure when the file is later read.
+    ''' A failed capture or save is handed to the caller, which reports it.
     ''' </summary>
     Private Sub SaveCaptureToFile(ByVal Path As String)
 
@@ -262,7 +266,7 @@ Partial Public Class frmPile
 
             Dim img As Bitmap
 
-            ' A failed delete is ignored; the save below then overwrites or fails silently.
+            ' A failed delete is ignored; the save below then overwrites or fails.
             Try
                 If IO.File.Exists(Path) = True Then
                     IO.File.Delete(Path)
@@ -278,10 +282,12 @@ Partial Public Class frmPile
             img = CaptureWindow()
 
             img.Save(Path, Imaging.ImageFormat.Bmp)
+            img.Dispose()
 
             GetHelpLink().Visible = True
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -307,6 +313,9 @@ Partial Public Class frmPile
         BitBlt(hdcBitmap, 0, 0, GetPictureBox().Width + 2, GetPictureBox().Height + 2, hdc_win, GetPictureBox().Left + 3, 75, SrcCopyRop)
         ' The HDC must be released before the bitmap is saved or drawn on through GDI+.
         gr1.ReleaseHdc(hdcBitmap)
+        ReleaseDC(Me.Handle, hdc_win)
+        gr1.Dispose()
+        screen_graphics.Dispose()
 
     End Function
 

@@ -328,6 +328,7 @@ Partial Public Class frmPile
     ''' copying is done. IntPtr.Zero signals failure.
     ''' </summary>
     Public Declare Function GetWindowDC Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+    Public Declare Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
 #End Region
 
     ''' <summary>

@@ -98,6 +98,9 @@ Public Class AnalysisTests
         Assert.Equal(CSng(Math.PI / 4 * 51.1), w.ComputeActiveForce(), 2)
         w.UseMaximumPressure = False
         Assert.Equal(CSng(Math.PI / 4 * 200), w.ComputeActiveForce(), 2)
+        ' A tip below the last layer has no soil to bear on.
+        WallAnalysis.WallHeight = 25
+        Assert.Throws(Of InvalidOperationException)(Function() w.ComputeActiveForce())
     End Sub
 
     <Fact>

@@ -181,6 +181,25 @@ Public Class CalculationTests
     End Sub
 
     <Fact>
+    Public Sub CalculateWithEqualStartAndEndGivesThatOneDepth()
+        Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
+        main.SeventhTextBox.Text = "5"
+        main.EighthTextBox.Text = "5"
+        Dim bearingRows As Integer
+        Dim depth As Object
+        Ui.WithDialogs(Sub() main.ToolStripButton5.PerformClick(),
+                       Sub(f As Form)
+                           Dim results As RalmeZa.frmResults = CType(f, RalmeZa.frmResults)
+                           bearingRows = results.dgBearing.Rows.Count
+                           depth = results.dgBearing.Rows(1)("#15102")
+                           f.Close()
+                       End Sub)
+        Assert.Equal(1 + 1, bearingRows)
+        Assert.Equal(5.0, CDbl(depth))
+        main.Hide()
+    End Sub
+
+    <Fact>
     Public Sub ParameterChartsPlotEachStep()
         Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
         Dim points As New List(Of Integer)

@@ -461,10 +461,11 @@ Partial Module AnalysisGlobals
             Dim layer As SoilLayer
             Dim factorSquared As Single
             ' The layer at the tip depth is required, because the code below dereferences it. A
-            ' tip exactly on a shared boundary takes the upper layer.
+            ' tip exactly on a shared boundary takes the upper layer; a tip below the last layer
+            ' stops the calculation with an error.
             layer = Profile.LayerAt(WallHeight)
             factorSquared = LoadFactor ^ 2
-            If layer Is Nothing Then Debugger.Break()
+            If layer Is Nothing Then Throw New InvalidOperationException("No soil layer at depth " & WallHeight & " m")
             ' Only the EndBearing standard computes EarthPressure. Otherwise the layer's
             ' previously stored EarthPressure is reused for baseLoad.
             If Settings.Standard = ReportPrinting.ReportState.LevelCode.EndBearing Then
@@ -796,7 +797,7 @@ Partial Module AnalysisGlobals
                 End If
             End If
             Try
-                Dim reader As XmlTextReader = New XmlTextReader(Me.FilePath)
+                Using reader As XmlTextReader = New XmlTextReader(Me.FilePath)
                 With reader
                     ' A DOCTYPE makes reading throw instead of being processed.
                     .DtdProcessing = DtdProcessing.Prohibit
@@ -849,6 +850,7 @@ Partial Module AnalysisGlobals
                     .ReadEndElement()
                     .Close()
                 End With
+                End Using
                 OpenProject = True
             Catch ex As Exception
                 MsgBox(ex.Message)

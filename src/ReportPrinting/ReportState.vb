@@ -91,8 +91,9 @@ Friend Module ReportState
             e.PageBounds.Height - x - 30)
         ' The logo and footer text use fixed positions from the paper size and ignore the margins.
         ' If the logo file is missing, only the logo is skipped.
-        e.Graphics.DrawImage(Image.FromFile(LogoPath), e.PageSettings.PaperSize.Width - _
-            125, 1050, 50, 50)
+        Dim logo As Image = Image.FromFile(LogoPath)
+        If logo IsNot Nothing Then e.Graphics.DrawImage(logo, e.PageSettings.PaperSize.Width - _
+            125, 1050, 50, 50) : logo.Dispose()
         e.Graphics.DrawString(FooterText, New Font("Courier New", 8, FontStyle.Regular, _
             GraphicsUnit.Point), SolidBrushP, e.PageSettings.PaperSize.Width - _
             350, 1065)

@@ -360,7 +360,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property Prev() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("_2013_02_27_1118___Next1", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("Prev", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
