@@ -6,6 +6,15 @@ Imports System.Reflection
 Friend Module Ui
 
     ''' <summary>
+    ''' Each window's Load saves a setting, and Mono's registry writes it out from a timer 3 s later. When the runner
+    ''' unloads the test domain while Mono's timer thread still sorts a new timer, the abort becomes an unhandled
+    ''' exception and the unload hangs; so the unload first waits until those timers are done.
+    ''' </summary>
+    Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Threading.Thread.Sleep(3500)
+    End Sub
+
+    ''' <summary>
     ''' Builds the main window through the program's own start (MyApplication.OnCreateMainForm) and shows it.
     ''' The window is never closed: closing it ends the process, as the program wants.
     ''' </summary>
