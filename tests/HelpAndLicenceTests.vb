@@ -78,8 +78,7 @@ Public Class HelpAndLicenceTests
     Public Sub WebLinksAreHandedToXdgOpen()
         Dim main As RalmeZa.frmPile = Ui.NewWindow()
         ' An xdg-open on PATH that records the URL it is given.
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ralmeza-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(folder)
+        Dim folder As String = ProjectFileTests.TempFolder()
         Dim record As String = IO.Path.Combine(folder, "url.txt")
         Dim script As String = IO.Path.Combine(folder, "xdg-open")
         IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf %s ""$1"" > """ & record & """" & vbLf)

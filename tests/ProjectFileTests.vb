@@ -33,7 +33,7 @@ Public Class ProjectFileTests
         Assert.True(blue > 50, "blue pixels: " & blue)
         main.Hide()
     End Sub
-    Private Shared Function TempFolder() As String
+    Friend Shared Function TempFolder() As String
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ralmeza-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Return folder
