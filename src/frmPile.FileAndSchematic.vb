@@ -135,11 +135,11 @@ Partial Public Class frmPile
         End With
     End Sub
 
-    Private Sub tsbNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+    Private Sub tsbCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Call CalculatePiles(True)
     End Sub
 
-    Private Sub tsbSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+    Private Sub tsbSaveJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         If ValidateInput() Then
             f_SaveInfo()
         Else
@@ -152,12 +152,12 @@ Partial Public Class frmPile
         Call f_LoadFromFile("")
     End Sub
 
-    Private Sub tsbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ToolStripMenuItem7.Click
+    Private Sub tsbNewJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ToolStripMenuItem7.Click
         Call f_EditProjectDetails()
     End Sub
 
 
-    Private Sub frmSheetPile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox.Paint
+    Private Sub PictureBox_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox.Paint
         Call subPaintSchem(e.Graphics)
     End Sub
     ''' <summary>
@@ -318,7 +318,7 @@ Partial Public Class frmPile
 #End Region
 
 #Region "Soil Properties"
-    Private Sub FillSoilPopulation(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
+    Private Sub menuExportSoil_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
         With ReportPrinting.ReportState.ReportOptions.Project.Export
             .Clear()
             ' Only the soil grid is offered for export.
@@ -337,12 +337,12 @@ Partial Public Class frmPile
 #End Region
 
 #Region "Edit/New/Analyse"
-    Private Sub menuNewSoil_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+    Private Sub tsbParameterCharts_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         Call CalculatePiles(False)
         ShowPileCharts()
     End Sub
 
-    Private Sub chkPileCap_CheckedChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles PileComboBox.SelectedIndexChanged
+    Private Sub PileComboBox_SelectedIndexChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles PileComboBox.SelectedIndexChanged
         ' Design method index 0 clears and locks the pile name and resets both selectors to their
         ' first entry. Any other method unlocks them on their second entry.
         If Me.GetPileComboBox().SelectedIndex = 0 Then

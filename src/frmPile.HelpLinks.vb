@@ -2,37 +2,35 @@ Option Strict On
 Partial Public Class frmPile
     Inherits Form
 
-    Private Sub OpenFirstLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click, ToolStripButton9.Click
+    Private Sub OpenHelpTopic1(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click, ToolStripButton9.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic1")
     End Sub
 
-    Private Sub OpenSecondLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
+    Private Sub OpenHelpTopic2(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic2")
     End Sub
 
-    Private Sub OpenThirdLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles HintLabel.Click
+    Private Sub OpenHelpTopic3(ByVal sender As Object, ByVal e As System.EventArgs) Handles HintLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic3")
     End Sub
 
-    Private Sub OpenFourthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetLabel.Click
+    Private Sub OpenHelpTopic4(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic4")
     End Sub
 
-    Private Sub OpenFifthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintLabel.Click
+    Private Sub OpenHelpTopic5(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintLabel.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic5")
     End Sub
 
-    Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ContactLink.LinkClicked
-        ' This link-label handler takes HelpTopic6, so the later ordinal handler names run one
-        ' behind their topic numbers.
+    Private Sub OpenHelpTopic6(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ContactLink.LinkClicked
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic6")
     End Sub
 
-    Private Sub OpenSixthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.Click
+    Private Sub OpenHelpTopic7(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic7")
     End Sub
 
-    Private Sub OpenSeventhLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.Click
+    Private Sub OpenHelpTopic8(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.Click
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic8")
     End Sub
 
@@ -50,17 +48,17 @@ Partial Public Class frmPile
         JaldetiaTools.Project.Navigate2("")
     End Sub
 
-    Private Sub OpenEighthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
+    Private Sub OpenPileDemoDownload(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         JaldetiaTools.Project.Navigate2("http://vendor.example/Downloads/Demo_PileDrill.pile")
 
     End Sub
 
-    Private Sub OpenNinthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
+    Private Sub OpenNailDemoDownload(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
         JaldetiaTools.Project.Navigate2("http://vendor.example/Downloads/Demo_NailDrill.pile")
 
     End Sub
 
-    Private Sub OpenTenthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles TutorialVideosMenuItem.Click
+    Private Sub OpenTutorialVideo(ByVal sender As Object, ByVal e As System.EventArgs) Handles TutorialVideosMenuItem.Click
         JaldetiaTools.Project.Navigate2("http://www.vendor.example/help/Downloads/videos/2012-11-23_14-00-00-3point.wmv")
 
     End Sub
@@ -69,14 +67,14 @@ Partial Public Class frmPile
         MsgBox("About " & ReportPrinting.ReportState.SettingsAppName & ".", MsgBoxStyle.Information)
     End Sub
 
-    Private Sub OpenEleventhLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles HomePageMenuItem.Click
+    Private Sub OpenNewsPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles HomePageMenuItem.Click
         ' Errors are suppressed here. In the demo download handlers above, a failing Navigate2
         ' reaches the caller instead.
         On Error Resume Next
         JaldetiaTools.Project.Navigate2("http://www.supplier.example/index.php/the-news.html")
     End Sub
 
-    Private Sub OpenTwelfthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
+    Private Sub OpenOnlineHelpPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
         On Error Resume Next
         JaldetiaTools.Project.Navigate2("http://www.vendor.example/ExcavationSupport.html")
     End Sub
@@ -89,7 +87,7 @@ Partial Public Class frmPile
 
     End Sub
 
-    Private Sub OpenThirteenthLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.Click
+    Private Sub OpenHelpTopic9(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.Click
         On Error Resume Next
         ReportPrinting.ReportState.ShowHelpTopic(Me, "HelpTopic9")
 

@@ -140,7 +140,7 @@ Partial Public Class frmPile
         UpdateTotalLabel()
     End Sub
 
-    Private Sub OnGridRowEntered(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.AfterAddRow
+    Private Sub OnGridRowAdded(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles PileGrid.AfterAddRow
         ' Entering a row always overwrites column 6 with this placeholder, replacing any value
         ' already there.
         GetPileGrid.Rows(e.Row)(6) = "ENTER VALUE"

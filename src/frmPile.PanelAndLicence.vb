@@ -404,13 +404,13 @@ Partial Public Class frmPile
     End Sub
 
 
-    Private Sub OnShowFormClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdMenuItem.Click
+    Private Sub OnCalculateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdMenuItem.Click
         CalculatePiles(True)
 
     End Sub
 
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthMenuItem2.Click
+    Private Sub OnParameterChartsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthMenuItem2.Click
         ShowPileCharts()
     End Sub
 End Class

@@ -354,11 +354,11 @@ Partial Public Class frmPile
     Private Sub ResetInputs() Handles NinthMenuItem.Click
         ' When defaults are already marked as applied, nothing is asked and nothing changes.
         If _defaultsApplied = False Then
-            ' Yes runs AddPileEntries and then resets the fields. No skips AddPileEntries but
+            ' Yes runs ClearResults and then resets the fields. No skips ClearResults but
             ' still resets every field and the project. Only Cancel leaves everything untouched.
             Dim iret As Integer = MsgBox("Are you sure you want to erase all entry and calculations?", MsgBoxStyle.YesNoCancel, "")
             If iret = MsgBoxResult.Yes Then
-                AddPileEntries()
+                ClearResults()
             ElseIf iret = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -387,7 +387,7 @@ Partial Public Class frmPile
         End If
     End Sub
 
-    Private Sub AddPileEntries()
+    Private Sub ClearResults()
         ' Erases the calculation results kept from the last run.
         ReportState.PrintItems = New EarthPressure.AnalysisGlobals.SoilProperties(0) {}
         ReportState.ReportRows = New List(Of EarthPressure.AnalysisGlobals.SoilLayer)
