@@ -36,50 +36,50 @@ Partial Public Class frmPile
         Next
 
         ReportState.ReportName = StringTable.StringLookup.GetString(13198)
-        If Val(SeventhTextBox.Text) < 0 Then
+        If Val(txtLmin.Text) < 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13256)
         End If
         ' The end depth is checked against the value in the row before the last grid row, after
         ' empty rows are gone.
-        If Val(EighthTextBox.Text) <= 0 Or Val(EighthTextBox.Text) > Val(GetPileGrid.Rows(GetPileGrid.Rows.Count - 2).Item(StringTable.StringLookup.GetString(14916))) Then
+        If Val(txtLmax.Text) <= 0 Or Val(txtLmax.Text) > Val(GetPileGrid.Rows(GetPileGrid.Rows.Count - 2).Item(StringTable.StringLookup.GetString(14916))) Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13324)
         End If
-        If Val(NinthTextBox.Text) < 1 Then
+        If Val(txtLsteps.Text) < 1 Then
             ' Too few steps is not reported as an error; it silently becomes 100.
-            NinthTextBox.Text = 100
+            txtLsteps.Text = 100
         End If
-        If Val(EleventhTextBox.Text) < 1 Then
+        If Val(txtFSb.Text) < 1 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13466)
         End If
-        If Val(TenthTextBox.Text) < 1 Then
+        If Val(txtFSs.Text) < 1 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13564)
         End If
 
         ReportState.ReportName += StringTable.StringLookup.GetString(13672)
-        If Val(SeventhTextBox.Text) = 0 And Val(EighthTextBox.Text) = 0 Then
+        If Val(txtLmin.Text) = 0 And Val(txtLmax.Text) = 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13730)
         End If
-        If Val(SecondTextBox.Text) <= 0 Then
+        If Val(txtDia_Top.Text) <= 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13810)
         End If
-        If Val(FirstTextBox.Text) <= 0 Then
+        If Val(txtDia_Bottom.Text) <= 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(13908)
         End If
-        If Val(SixthTextBox.Text) < 1 Then
+        If Val(txtBellRatio.Text) < 1 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(14012)
         End If
 
         ReportState.ReportName += StringTable.StringLookup.GetString(14104)
-        If Val(ThirdTextBox.Text) <= 0 Then
+        If Val(txtShaftUnitWeight.Text) <= 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(14162)
         End If
-        If Val(FourthTextBox.Text) <= 0 Then
+        If Val(txtShaftEs.Text) <= 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(14264)
         End If
         ReportState.ReportName += StringTable.StringLookup.GetString(14390)
 
 
-        If SecondCheckBox.Checked And Val(FifthTextBox.Text) < 0 Then
+        If chkGWT.Checked And Val(txtGWT.Text) < 0 Then
             ReportState.ReportName += StringTable.StringLookup.GetString(14440)
         End If
 
@@ -110,15 +110,15 @@ Partial Public Class frmPile
 
         'Calculate the location of output
         Dim i As Integer
-        Dim D1 As Single = Val(SeventhTextBox.Text)
-        Dim D2 As Single = Val(EighthTextBox.Text)
+        Dim D1 As Single = Val(txtLmin.Text)
+        Dim D2 As Single = Val(txtLmax.Text)
         ' Depth step between outputs, for example D1 = 0, D2 = 10 and 100 steps gives 0.1.
-        Dim QStep As Single = (D2 - D1) / Val(NinthTextBox.Text)
+        Dim QStep As Single = (D2 - D1) / Val(txtLsteps.Text)
 
         ' A VB array bound is the upper index, so this holds steps + 1 entries. That matches the
         ' depths from D1 to D2 inclusive, e.g. 101 entries for 100 steps. Equal depths give one
         ' entry, at that depth.
-        ReportState.PrintItems = New SoilProperties(IIf(QStep = 0, 0, CInt(Val(NinthTextBox.Text)))) {}
+        ReportState.PrintItems = New SoilProperties(IIf(QStep = 0, 0, CInt(Val(txtLsteps.Text)))) {}
         ReportState.ReportRows = New List(Of SoilLayer)
         Dim tkNewItem As SoilLayer
         ' Rows with zero in this column are skipped; LayerNumber counts only the layers kept.
@@ -160,35 +160,35 @@ Partial Public Class frmPile
         AnalysisGlobals.Units = CalculationMode.SI
         With ReportState.ReportOptions
             .Project = ReportState.CurrentProject
-            .Settings.Parameters.UseLateralLimit = FirstCheckBox.Checked
+            .Settings.Parameters.UseLateralLimit = chkBell.Checked
             .Settings.Parameters.UseInclination = GetFirstCheckBox.Checked
-            .Settings.Parameters.FirstFactor = CSng(Val(SeventhTextBox.Text))
-            .Settings.Parameters.SecondFactor = CSng(Val(EighthTextBox.Text))
+            .Settings.Parameters.FirstFactor = CSng(Val(txtLmin.Text))
+            .Settings.Parameters.SecondFactor = CSng(Val(txtLmax.Text))
             .Settings.Parameters.ThirdFactor = Val(GetSecondTextBox.Text)
             .Settings.Parameters.FourthFactor = Val(GetThirdTextBox.Text)
             .Settings.Parameters.FifthFactor = Val(GetFourthTextBox.Text)
             ' Combo indexes become 1-based codes; no selection (-1) gives 0.
             .DesignMethod = (GetPileComboBox.SelectedIndex + 1)
             .Profile.Layers = ReportState.ReportRows
-            .Profile.Water.Level = Val(FifthTextBox.Text)
-            .Profile.Water.HasWaterTable = SecondCheckBox.Checked
-            .Section.TopWidth = Val(SecondTextBox.Text)
-            .Section.BottomWidth = Val(FirstTextBox.Text)
+            .Profile.Water.Level = Val(txtGWT.Text)
+            .Profile.Water.HasWaterTable = chkGWT.Checked
+            .Section.TopWidth = Val(txtDia_Top.Text)
+            .Section.BottomWidth = Val(txtDia_Bottom.Text)
             ' A percent becomes a fraction, e.g. 25 gives 0.25. It is 0 when unchecked.
             .Section.Cover = IIf(GetFirstCheckBox.Checked, Val(GetFirstTextBox.Text) / 100, 0)
-            .Material.MaterialName = (FirstComboBox.SelectedIndex)
-            .Material.UnitWeight = Val(ThirdTextBox.Text)
-            .Material.SaturatedUnitWeight = Val(FourthTextBox.Text)
+            .Material.MaterialName = (cmbMaterial.SelectedIndex)
+            .Material.UnitWeight = Val(txtShaftUnitWeight.Text)
+            .Material.SaturatedUnitWeight = Val(txtShaftEs.Text)
             .UseMaximumPressure = GetSecondCheckBox.Checked
             .UseLimitingState = GetThirdCheckBox.Checked
-            .WallCondition = SecondComboBox.SelectedIndex + 1
-            .Spacing.AlongSpacing = Val(EleventhTextBox.Text)
-            .Spacing.AcrossSpacing = Val(TenthTextBox.Text)
+            .WallCondition = cmbShaftInstallType.SelectedIndex + 1
+            .Spacing.AlongSpacing = Val(txtFSb.Text)
+            .Spacing.AcrossSpacing = Val(txtFSs.Text)
             ' The factor is 1 unless the option is checked.
-            .LoadFactor = IIf(FirstCheckBox.Checked, Val(SixthTextBox.Text), 1)
+            .LoadFactor = IIf(chkBell.Checked, Val(txtBellRatio.Text), 1)
 
             .Settings.SoilGroupSetting = PileOption.Standard
-            If ThirdComboBox.SelectedIndex = 0 Then
+            If cmbAnalysisMethod.SelectedIndex = 0 Then
                 .Settings.Standard = LevelCode.EndBearing
                 .Settings.StandardCase = LevelCode.SkinFriction
             End If
@@ -220,7 +220,7 @@ Partial Public Class frmPile
                 End If
                 ' Pressures are filled only for the first mode; otherwise PropertyTen to
                 ' PropertyThirteen keep their defaults.
-                If ThirdComboBox.SelectedIndex = 0 Then
+                If cmbAnalysisMethod.SelectedIndex = 0 Then
                     ReportState.ReportOptions.ComputePressures(OutputFormat.Smooth)
                     .PropertyTen = ReportState.ReportOptions.Pressures.ActiveComponent
                     .PropertyEleven = ReportState.ReportOptions.Pressures.SurchargeComponent

@@ -9,22 +9,22 @@ Partial Class frmPile
         Me._components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPile))
         Me.FirstLabel = New System.Windows.Forms.Label()
-        Me.SecondComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbShaftInstallType = New System.Windows.Forms.ComboBox()
         Me.SeventhLabel = New System.Windows.Forms.Label()
-        Me.FourthTextBox = New System.Windows.Forms.TextBox()
+        Me.txtShaftEs = New System.Windows.Forms.TextBox()
         Me.SixthLabel = New System.Windows.Forms.Label()
-        Me.FirstComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbMaterial = New System.Windows.Forms.ComboBox()
         Me.FourthLabel = New System.Windows.Forms.Label()
-        Me.ThirdTextBox = New System.Windows.Forms.TextBox()
+        Me.txtShaftUnitWeight = New System.Windows.Forms.TextBox()
         Me.FifthLabel = New System.Windows.Forms.Label()
-        Me.SixthTextBox = New System.Windows.Forms.TextBox()
-        Me.FirstCheckBox = New System.Windows.Forms.CheckBox()
-        Me.SecondTextBox = New System.Windows.Forms.TextBox()
+        Me.txtBellRatio = New System.Windows.Forms.TextBox()
+        Me.chkBell = New System.Windows.Forms.CheckBox()
+        Me.txtDia_Top = New System.Windows.Forms.TextBox()
         Me.ThirdLabel = New System.Windows.Forms.Label()
         Me.SecondLabel = New System.Windows.Forms.Label()
-        Me.FirstTextBox = New System.Windows.Forms.TextBox()
-        Me.FifthTextBox = New System.Windows.Forms.TextBox()
-        Me.SecondCheckBox = New System.Windows.Forms.CheckBox()
+        Me.txtDia_Bottom = New System.Windows.Forms.TextBox()
+        Me.txtGWT = New System.Windows.Forms.TextBox()
+        Me.chkGWT = New System.Windows.Forms.CheckBox()
         Me.MainTabControl = New System.Windows.Forms.TabControl()
         Me.FirstTabPage = New System.Windows.Forms.TabPage()
         Me.ContactLink = New System.Windows.Forms.LinkLabel()
@@ -59,13 +59,13 @@ Partial Class frmPile
         Me.FirstLabel2 = New System.Windows.Forms.Label()
         Me.TenthLabel2 = New System.Windows.Forms.Label()
         Me.EleventhLabel2 = New System.Windows.Forms.Label()
-        Me.TenthTextBox = New System.Windows.Forms.TextBox()
+        Me.txtFSs = New System.Windows.Forms.TextBox()
         Me.EleventhLabel = New System.Windows.Forms.Label()
         Me.SecondCheckBox2 = New System.Windows.Forms.CheckBox()
-        Me.EleventhTextBox = New System.Windows.Forms.TextBox()
+        Me.txtFSb = New System.Windows.Forms.TextBox()
         Me.ThirdCheckBox = New System.Windows.Forms.CheckBox()
         Me.TwelfthLabel = New System.Windows.Forms.Label()
-        Me.ThirdComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbAnalysisMethod = New System.Windows.Forms.ComboBox()
         Me.FirstTabPage2 = New System.Windows.Forms.TabPage()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -73,12 +73,12 @@ Partial Class frmPile
         Me.FirstTextBox2 = New System.Windows.Forms.TextBox()
         Me.FirstCheckBox2 = New System.Windows.Forms.CheckBox()
         Me.SixthLabel2 = New System.Windows.Forms.Label()
-        Me.NinthTextBox = New System.Windows.Forms.TextBox()
+        Me.txtLsteps = New System.Windows.Forms.TextBox()
         Me.TenthLabel = New System.Windows.Forms.Label()
         Me.SecondLabel2 = New System.Windows.Forms.Label()
-        Me.SeventhTextBox = New System.Windows.Forms.TextBox()
+        Me.txtLmin = New System.Windows.Forms.TextBox()
         Me.EighthLabel = New System.Windows.Forms.Label()
-        Me.EighthTextBox = New System.Windows.Forms.TextBox()
+        Me.txtLmax = New System.Windows.Forms.TextBox()
         Me.NinthLabel = New System.Windows.Forms.Label()
         Me.SeventhLabel2 = New System.Windows.Forms.Label()
         Me.EighthLabel2 = New System.Windows.Forms.Label()
@@ -205,16 +205,16 @@ Partial Class frmPile
         Me.FirstLabel.Size = New System.Drawing.Size(192, 13)
         Me.FirstLabel.TabIndex = 0
         Me.FirstLabel.Text = "Nom du schéma pris dans la définition"
-        'SecondComboBox
-        Me.SecondComboBox.BackColor = System.Drawing.Color.White
-        Me.SecondComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.SecondComboBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SecondComboBox.FormattingEnabled = True
-        Me.SecondComboBox.Items.AddRange(New Object() {"Fonçage", "Percussion"})
-        Me.SecondComboBox.Location = New System.Drawing.Point(151, 33)
-        Me.SecondComboBox.Name = "cbSchema"
-        Me.SecondComboBox.Size = New System.Drawing.Size(121, 21)
-        Me.SecondComboBox.TabIndex = 1
+        'cmbShaftInstallType
+        Me.cmbShaftInstallType.BackColor = System.Drawing.Color.White
+        Me.cmbShaftInstallType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbShaftInstallType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.cmbShaftInstallType.FormattingEnabled = True
+        Me.cmbShaftInstallType.Items.AddRange(New Object() {"Fonçage", "Percussion"})
+        Me.cmbShaftInstallType.Location = New System.Drawing.Point(151, 33)
+        Me.cmbShaftInstallType.Name = "cbSchema"
+        Me.cmbShaftInstallType.Size = New System.Drawing.Size(121, 21)
+        Me.cmbShaftInstallType.TabIndex = 1
         'SeventhLabel
         Me.SeventhLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.SeventhLabel.Location = New System.Drawing.Point(10, 36)
@@ -223,12 +223,12 @@ Partial Class frmPile
         Me.SeventhLabel.TabIndex = 16
         Me.SeventhLabel.Text = "Schéma de pile de fondation"
         Me.SeventhLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'FourthTextBox
-        Me.FourthTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FourthTextBox.Location = New System.Drawing.Point(151, 129)
-        Me.FourthTextBox.Name = "txtDiametre"
-        Me.FourthTextBox.Size = New System.Drawing.Size(51, 20)
-        Me.FourthTextBox.TabIndex = 4
+        'txtShaftEs
+        Me.txtShaftEs.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtShaftEs.Location = New System.Drawing.Point(151, 129)
+        Me.txtShaftEs.Name = "txtDiametre"
+        Me.txtShaftEs.Size = New System.Drawing.Size(51, 20)
+        Me.txtShaftEs.TabIndex = 4
         'SixthLabel
         Me.SixthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.SixthLabel.Location = New System.Drawing.Point(10, 132)
@@ -237,15 +237,15 @@ Partial Class frmPile
         Me.SixthLabel.TabIndex = 13
         Me.SixthLabel.Text = "Longueur de la pile (m)"
         Me.SixthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'FirstComboBox
-        Me.FirstComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.FirstComboBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstComboBox.FormattingEnabled = True
-        Me.FirstComboBox.Items.AddRange(New Object() {"0%", "10%", "20%"})
-        Me.FirstComboBox.Location = New System.Drawing.Point(151, 65)
-        Me.FirstComboBox.Name = "cbLongP"
-        Me.FirstComboBox.Size = New System.Drawing.Size(121, 21)
-        Me.FirstComboBox.TabIndex = 2
+        'cmbMaterial
+        Me.cmbMaterial.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbMaterial.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.cmbMaterial.FormattingEnabled = True
+        Me.cmbMaterial.Items.AddRange(New Object() {"0%", "10%", "20%"})
+        Me.cmbMaterial.Location = New System.Drawing.Point(151, 65)
+        Me.cmbMaterial.Name = "cbLongP"
+        Me.cmbMaterial.Size = New System.Drawing.Size(121, 21)
+        Me.cmbMaterial.TabIndex = 2
         'FourthLabel
         Me.FourthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.FourthLabel.Location = New System.Drawing.Point(10, 68)
@@ -254,12 +254,12 @@ Partial Class frmPile
         Me.FourthLabel.TabIndex = 10
         Me.FourthLabel.Text = "Longueur de pile en porte-à-faux"
         Me.FourthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'ThirdTextBox
-        Me.ThirdTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ThirdTextBox.Location = New System.Drawing.Point(151, 98)
-        Me.ThirdTextBox.Name = "txtQNref"
-        Me.ThirdTextBox.Size = New System.Drawing.Size(51, 20)
-        Me.ThirdTextBox.TabIndex = 3
+        'txtShaftUnitWeight
+        Me.txtShaftUnitWeight.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtShaftUnitWeight.Location = New System.Drawing.Point(151, 98)
+        Me.txtShaftUnitWeight.Name = "txtQNref"
+        Me.txtShaftUnitWeight.Size = New System.Drawing.Size(51, 20)
+        Me.txtShaftUnitWeight.TabIndex = 3
         'FifthLabel
         Me.FifthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.FifthLabel.Location = New System.Drawing.Point(10, 101)
@@ -268,30 +268,30 @@ Partial Class frmPile
         Me.FifthLabel.TabIndex = 11
         Me.FifthLabel.Text = "qN (MPa)"
         Me.FifthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'SixthTextBox
-        Me.SixthTextBox.BackColor = System.Drawing.Color.White
-        Me.SixthTextBox.Enabled = False
-        Me.SixthTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SixthTextBox.Location = New System.Drawing.Point(251, 174)
-        Me.SixthTextBox.Name = "txtFSref"
-        Me.SixthTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.SixthTextBox.TabIndex = 9
-        Me.SixthTextBox.Text = "1.4"
-        'FirstCheckBox
-        Me.FirstCheckBox.AutoSize = True
-        Me.FirstCheckBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstCheckBox.Location = New System.Drawing.Point(7, 177)
-        Me.FirstCheckBox.Name = "cbActive"
-        Me.FirstCheckBox.Size = New System.Drawing.Size(241, 17)
-        Me.FirstCheckBox.TabIndex = 8
-        Me.FirstCheckBox.Text = "Ajuster la capacité limite pour atteindre ce facteur"
-        Me.FirstCheckBox.UseVisualStyleBackColor = True
-        'SecondTextBox
-        Me.SecondTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SecondTextBox.Location = New System.Drawing.Point(73, 31)
-        Me.SecondTextBox.Name = "txtAlphaMini"
-        Me.SecondTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.SecondTextBox.TabIndex = 1
+        'txtBellRatio
+        Me.txtBellRatio.BackColor = System.Drawing.Color.White
+        Me.txtBellRatio.Enabled = False
+        Me.txtBellRatio.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtBellRatio.Location = New System.Drawing.Point(251, 174)
+        Me.txtBellRatio.Name = "txtFSref"
+        Me.txtBellRatio.Size = New System.Drawing.Size(43, 20)
+        Me.txtBellRatio.TabIndex = 9
+        Me.txtBellRatio.Text = "1.4"
+        'chkBell
+        Me.chkBell.AutoSize = True
+        Me.chkBell.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.chkBell.Location = New System.Drawing.Point(7, 177)
+        Me.chkBell.Name = "cbActive"
+        Me.chkBell.Size = New System.Drawing.Size(241, 17)
+        Me.chkBell.TabIndex = 8
+        Me.chkBell.Text = "Ajuster la capacité limite pour atteindre ce facteur"
+        Me.chkBell.UseVisualStyleBackColor = True
+        'txtDia_Top
+        Me.txtDia_Top.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtDia_Top.Location = New System.Drawing.Point(73, 31)
+        Me.txtDia_Top.Name = "txtAlphaMini"
+        Me.txtDia_Top.Size = New System.Drawing.Size(43, 20)
+        Me.txtDia_Top.TabIndex = 1
         'ThirdLabel
         Me.ThirdLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.ThirdLabel.Location = New System.Drawing.Point(4, 33)
@@ -308,31 +308,31 @@ Partial Class frmPile
         Me.SecondLabel.TabIndex = 6
         Me.SecondLabel.Text = "qSU (MPa)"
         Me.SecondLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'FirstTextBox
-        Me.FirstTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstTextBox.Location = New System.Drawing.Point(251, 31)
-        Me.FirstTextBox.Name = "txtQSU"
-        Me.FirstTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.FirstTextBox.TabIndex = 2
-        'FifthTextBox
-        Me.FifthTextBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FifthTextBox.BackColor = System.Drawing.Color.White
-        Me.FifthTextBox.Enabled = False
-        Me.FifthTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FifthTextBox.Location = New System.Drawing.Point(547, 5)
-        Me.FifthTextBox.Name = "txtFactSM"
-        Me.FifthTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.FifthTextBox.TabIndex = 3
-        'SecondCheckBox
-        Me.SecondCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondCheckBox.AutoSize = True
-        Me.SecondCheckBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SecondCheckBox.Location = New System.Drawing.Point(413, 7)
-        Me.SecondCheckBox.Name = "cbSMPressiometrique"
-        Me.SecondCheckBox.Size = New System.Drawing.Size(136, 17)
-        Me.SecondCheckBox.TabIndex = 2
-        Me.SecondCheckBox.Text = "Fact. Selon pressiométrie"
-        Me.SecondCheckBox.UseVisualStyleBackColor = True
+        'txtDia_Bottom
+        Me.txtDia_Bottom.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtDia_Bottom.Location = New System.Drawing.Point(251, 31)
+        Me.txtDia_Bottom.Name = "txtQSU"
+        Me.txtDia_Bottom.Size = New System.Drawing.Size(43, 20)
+        Me.txtDia_Bottom.TabIndex = 2
+        'txtGWT
+        Me.txtGWT.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtGWT.BackColor = System.Drawing.Color.White
+        Me.txtGWT.Enabled = False
+        Me.txtGWT.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtGWT.Location = New System.Drawing.Point(547, 5)
+        Me.txtGWT.Name = "txtFactSM"
+        Me.txtGWT.Size = New System.Drawing.Size(43, 20)
+        Me.txtGWT.TabIndex = 3
+        'chkGWT
+        Me.chkGWT.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.chkGWT.AutoSize = True
+        Me.chkGWT.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.chkGWT.Location = New System.Drawing.Point(413, 7)
+        Me.chkGWT.Name = "cbSMPressiometrique"
+        Me.chkGWT.Size = New System.Drawing.Size(136, 17)
+        Me.chkGWT.TabIndex = 2
+        Me.chkGWT.Text = "Fact. Selon pressiométrie"
+        Me.chkGWT.UseVisualStyleBackColor = True
         'MainTabControl
         Me.MainTabControl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
@@ -351,9 +351,9 @@ Partial Class frmPile
         Me.FirstTabPage.Controls.Add(Me.ContactLink)
         Me.FirstTabPage.Controls.Add(Me.Label6)
         Me.FirstTabPage.Controls.Add(Me.FirstLabel)
-        Me.FirstTabPage.Controls.Add(Me.FifthTextBox)
+        Me.FirstTabPage.Controls.Add(Me.txtGWT)
         Me.FirstTabPage.Controls.Add(Me.Button1)
-        Me.FirstTabPage.Controls.Add(Me.SecondCheckBox)
+        Me.FirstTabPage.Controls.Add(Me.chkGWT)
         Me.FirstTabPage.Controls.Add(Me.PileGrid)
         Me.FirstTabPage.Controls.Add(Me.GroupBox1)
         Me.FirstTabPage.Controls.Add(Me.PileGroup)
@@ -712,13 +712,13 @@ Partial Class frmPile
         Me.EleventhLabel2.TabIndex = 17
         Me.EleventhLabel2.Text = "Méthode de calcul avec la résistance de pointe"
         Me.EleventhLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'TenthTextBox
-        Me.TenthTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.TenthTextBox.Location = New System.Drawing.Point(233, 190)
-        Me.TenthTextBox.Name = "txtGamaPile"
-        Me.TenthTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.TenthTextBox.TabIndex = 5
-        Me.TenthTextBox.Text = "24"
+        'txtFSs
+        Me.txtFSs.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtFSs.Location = New System.Drawing.Point(233, 190)
+        Me.txtFSs.Name = "txtGamaPile"
+        Me.txtFSs.Size = New System.Drawing.Size(43, 20)
+        Me.txtFSs.TabIndex = 5
+        Me.txtFSs.Text = "24"
         'EleventhLabel
         Me.EleventhLabel.BackColor = System.Drawing.Color.Transparent
         Me.EleventhLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
@@ -740,13 +740,13 @@ Partial Class frmPile
         Me.SecondCheckBox2.TabIndex = 3
         Me.SecondCheckBox2.Text = "Appliquer un facteur de sécurité"
         Me.SecondCheckBox2.UseVisualStyleBackColor = False
-        'EleventhTextBox
-        Me.EleventhTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.EleventhTextBox.Location = New System.Drawing.Point(233, 164)
-        Me.EleventhTextBox.Name = "txtPress"
-        Me.EleventhTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.EleventhTextBox.TabIndex = 4
-        Me.EleventhTextBox.Text = "2.7"
+        'txtFSb
+        Me.txtFSb.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtFSb.Location = New System.Drawing.Point(233, 164)
+        Me.txtFSb.Name = "txtPress"
+        Me.txtFSb.Size = New System.Drawing.Size(43, 20)
+        Me.txtFSb.TabIndex = 4
+        Me.txtFSb.Text = "2.7"
         'ThirdCheckBox
         Me.ThirdCheckBox.AutoSize = True
         Me.ThirdCheckBox.BackColor = System.Drawing.Color.Transparent
@@ -768,16 +768,16 @@ Partial Class frmPile
         Me.TwelfthLabel.TabIndex = 6
         Me.TwelfthLabel.Text = "Fact. Sécurité (RBD, Givé)"
         Me.TwelfthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'ThirdComboBox
-        Me.ThirdComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ThirdComboBox.Enabled = False
-        Me.ThirdComboBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ThirdComboBox.FormattingEnabled = True
-        Me.ThirdComboBox.Items.AddRange(New Object() {"Granulaire"})
-        Me.ThirdComboBox.Location = New System.Drawing.Point(233, 9)
-        Me.ThirdComboBox.Name = "cbTypeGrp"
-        Me.ThirdComboBox.Size = New System.Drawing.Size(96, 21)
-        Me.ThirdComboBox.TabIndex = 0
+        'cmbAnalysisMethod
+        Me.cmbAnalysisMethod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbAnalysisMethod.Enabled = False
+        Me.cmbAnalysisMethod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.cmbAnalysisMethod.FormattingEnabled = True
+        Me.cmbAnalysisMethod.Items.AddRange(New Object() {"Granulaire"})
+        Me.cmbAnalysisMethod.Location = New System.Drawing.Point(233, 9)
+        Me.cmbAnalysisMethod.Name = "cbTypeGrp"
+        Me.cmbAnalysisMethod.Size = New System.Drawing.Size(96, 21)
+        Me.cmbAnalysisMethod.TabIndex = 0
         'FirstTabPage2
         Me.FirstTabPage2.Controls.Add(Me.Label7)
         Me.FirstTabPage2.Controls.Add(Me.Label5)
@@ -785,18 +785,18 @@ Partial Class frmPile
         Me.FirstTabPage2.Controls.Add(Me.FirstTextBox2)
         Me.FirstTabPage2.Controls.Add(Me.FirstCheckBox2)
         Me.FirstTabPage2.Controls.Add(Me.SixthLabel2)
-        Me.FirstTabPage2.Controls.Add(Me.SixthTextBox)
-        Me.FirstTabPage2.Controls.Add(Me.NinthTextBox)
-        Me.FirstTabPage2.Controls.Add(Me.FirstCheckBox)
+        Me.FirstTabPage2.Controls.Add(Me.txtBellRatio)
+        Me.FirstTabPage2.Controls.Add(Me.txtLsteps)
+        Me.FirstTabPage2.Controls.Add(Me.chkBell)
         Me.FirstTabPage2.Controls.Add(Me.TenthLabel)
-        Me.FirstTabPage2.Controls.Add(Me.SecondTextBox)
+        Me.FirstTabPage2.Controls.Add(Me.txtDia_Top)
         Me.FirstTabPage2.Controls.Add(Me.SecondLabel2)
         Me.FirstTabPage2.Controls.Add(Me.ThirdLabel)
-        Me.FirstTabPage2.Controls.Add(Me.SeventhTextBox)
+        Me.FirstTabPage2.Controls.Add(Me.txtLmin)
         Me.FirstTabPage2.Controls.Add(Me.EighthLabel)
-        Me.FirstTabPage2.Controls.Add(Me.FirstTextBox)
+        Me.FirstTabPage2.Controls.Add(Me.txtDia_Bottom)
         Me.FirstTabPage2.Controls.Add(Me.SecondLabel)
-        Me.FirstTabPage2.Controls.Add(Me.EighthTextBox)
+        Me.FirstTabPage2.Controls.Add(Me.txtLmax)
         Me.FirstTabPage2.Controls.Add(Me.NinthLabel)
         Me.FirstTabPage2.Location = New System.Drawing.Point(4, 22)
         Me.FirstTabPage2.Name = "tpCourbeG"
@@ -862,12 +862,12 @@ Partial Class frmPile
         Me.SixthLabel2.Size = New System.Drawing.Size(195, 13)
         Me.SixthLabel2.TabIndex = 0
         Me.SixthLabel2.Text = "Méthode de calcul avec la résistance de pointe"
-        'NinthTextBox
-        Me.NinthTextBox.Location = New System.Drawing.Point(105, 278)
-        Me.NinthTextBox.Name = StringTable.StringLookup.GetString(5398)
-        Me.NinthTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.NinthTextBox.TabIndex = 8
-        Me.NinthTextBox.Text = StringTable.StringLookup.GetString(5420)
+        'txtLsteps
+        Me.txtLsteps.Location = New System.Drawing.Point(105, 278)
+        Me.txtLsteps.Name = StringTable.StringLookup.GetString(5398)
+        Me.txtLsteps.Size = New System.Drawing.Size(43, 20)
+        Me.txtLsteps.TabIndex = 8
+        Me.txtLsteps.Text = StringTable.StringLookup.GetString(5420)
         'TenthLabel
         Me.TenthLabel.ForeColor = System.Drawing.SystemColors.Desktop
         Me.TenthLabel.Location = New System.Drawing.Point(36, 280)
@@ -885,12 +885,12 @@ Partial Class frmPile
         Me.SecondLabel2.Size = New System.Drawing.Size(316, 32)
         Me.SecondLabel2.TabIndex = 3
         Me.SecondLabel2.Text = StringTable.StringLookup.GetString(5490)
-        'SeventhTextBox
-        Me.SeventhTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SeventhTextBox.Location = New System.Drawing.Point(73, 100)
-        Me.SeventhTextBox.Name = StringTable.StringLookup.GetString(5668)
-        Me.SeventhTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.SeventhTextBox.TabIndex = 4
+        'txtLmin
+        Me.txtLmin.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtLmin.Location = New System.Drawing.Point(73, 100)
+        Me.txtLmin.Name = StringTable.StringLookup.GetString(5668)
+        Me.txtLmin.Size = New System.Drawing.Size(43, 20)
+        Me.txtLmin.TabIndex = 4
         'EighthLabel
         Me.EighthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.EighthLabel.Location = New System.Drawing.Point(4, 102)
@@ -899,12 +899,12 @@ Partial Class frmPile
         Me.EighthLabel.TabIndex = 4
         Me.EighthLabel.Text = StringTable.StringLookup.GetString(5704)
         Me.EighthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'EighthTextBox
-        Me.EighthTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.EighthTextBox.Location = New System.Drawing.Point(251, 100)
-        Me.EighthTextBox.Name = StringTable.StringLookup.GetString(5730)
-        Me.EighthTextBox.Size = New System.Drawing.Size(43, 20)
-        Me.EighthTextBox.TabIndex = 5
+        'txtLmax
+        Me.txtLmax.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtLmax.Location = New System.Drawing.Point(251, 100)
+        Me.txtLmax.Name = StringTable.StringLookup.GetString(5730)
+        Me.txtLmax.Size = New System.Drawing.Size(43, 20)
+        Me.txtLmax.TabIndex = 5
         'NinthLabel
         Me.NinthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.NinthLabel.Location = New System.Drawing.Point(182, 102)
@@ -1246,10 +1246,10 @@ Partial Class frmPile
         Me.SecondTabPage.Controls.Add(Me.PileComboBox)
         Me.SecondTabPage.Controls.Add(Me.FirstLabel2)
         Me.SecondTabPage.Controls.Add(Me.EleventhLabel2)
-        Me.SecondTabPage.Controls.Add(Me.TenthTextBox)
+        Me.SecondTabPage.Controls.Add(Me.txtFSs)
         Me.SecondTabPage.Controls.Add(Me.EleventhLabel)
-        Me.SecondTabPage.Controls.Add(Me.ThirdComboBox)
-        Me.SecondTabPage.Controls.Add(Me.EleventhTextBox)
+        Me.SecondTabPage.Controls.Add(Me.cmbAnalysisMethod)
+        Me.SecondTabPage.Controls.Add(Me.txtFSb)
         Me.SecondTabPage.Controls.Add(Me.ThirdCheckBox)
         Me.SecondTabPage.Controls.Add(Me.TwelfthLabel)
         Me.SecondTabPage.Controls.Add(Me.SecondCheckBox2)
@@ -1319,10 +1319,10 @@ Partial Class frmPile
         Me.SecondTabControl.Size = New System.Drawing.Size(337, 289)
         Me.SecondTabControl.TabIndex = 3
         'ThirdTabPage
-        Me.ThirdTabPage.Controls.Add(Me.SecondComboBox)
-        Me.ThirdTabPage.Controls.Add(Me.FourthTextBox)
-        Me.ThirdTabPage.Controls.Add(Me.ThirdTextBox)
-        Me.ThirdTabPage.Controls.Add(Me.FirstComboBox)
+        Me.ThirdTabPage.Controls.Add(Me.cmbShaftInstallType)
+        Me.ThirdTabPage.Controls.Add(Me.txtShaftEs)
+        Me.ThirdTabPage.Controls.Add(Me.txtShaftUnitWeight)
+        Me.ThirdTabPage.Controls.Add(Me.cmbMaterial)
         Me.ThirdTabPage.Controls.Add(Me.SeventhLabel2)
         Me.ThirdTabPage.Controls.Add(Me.SeventhLabel)
         Me.ThirdTabPage.Controls.Add(Me.FifthLabel)

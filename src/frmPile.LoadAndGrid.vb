@@ -22,8 +22,8 @@ Partial Public Class frmPile
 
 #Region "scale hd tick"
     Private Sub DrawThresholdLine(ByVal e As C1.Win.C1Chart.C1Chart)
-        ' The threshold line is drawn only while SecondCheckBox is checked.
-        If Me.SecondCheckBox.Checked = False Then Exit Sub
+        ' The threshold line is drawn only while chkGWT is checked.
+        If Me.chkGWT.Checked = False Then Exit Sub
 
         Dim group As ChartGroup
         group = e.ChartGroups(0)
@@ -38,8 +38,8 @@ Partial Public Class frmPile
 
                 ' Val gives 0 for text that does not start with a number, so the line is then
                 ' drawn at zero.
-                e.ChartGroups(0).ChartData.SeriesList(1).Y.Add(Val((FifthTextBox.Text)))
-                e.ChartGroups(0).ChartData.SeriesList(1).Y.Add(Val((FifthTextBox.Text)))
+                e.ChartGroups(0).ChartData.SeriesList(1).Y.Add(Val((txtGWT.Text)))
+                e.ChartGroups(0).ChartData.SeriesList(1).Y.Add(Val((txtGWT.Text)))
 
                 group.ChartData.SeriesList(1).SymbolStyle.Shape = C1.Win.C1Chart.SymbolShapeEnum.Tri
                 group.ChartData.SeriesList(1).SymbolStyle.Size = 10
@@ -75,10 +75,10 @@ Partial Public Class frmPile
         ReportState.LogoPath = GetSetting(ReportState.SettingsAppName, "Preferences", "MDBFileName", "")
         RunStartupSequence()
         GetPileGrid.Rows(0).Height = 35
-        FirstComboBox.SelectedIndex = 0
+        cmbMaterial.SelectedIndex = 0
 
-        SecondComboBox.SelectedIndex = 0
-        ThirdComboBox.SelectedIndex = 0
+        cmbShaftInstallType.SelectedIndex = 0
+        cmbAnalysisMethod.SelectedIndex = 0
         GetPileComboBox.SelectedIndex = 0
         Me.Text = ReportState.SettingsAppName & " - " & My.Application.Info.Version.ToString
 
@@ -156,24 +156,24 @@ Partial Public Class frmPile
     End Sub
 
 
-    Private Sub OnTypeSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstComboBox.SelectedIndexChanged
-        ' Choices 1 and 2 force SecondComboBox to index 1 and lock it, and choice 0 unlocks it
+    Private Sub cmbMaterial_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMaterial.SelectedIndexChanged
+        ' Choices 1 and 2 force cmbShaftInstallType to index 1 and lock it, and choice 0 unlocks it
         ' without changing its selection.
-        Select Case FirstComboBox.SelectedIndex
+        Select Case cmbMaterial.SelectedIndex
             Case 0
-                ThirdTextBox.Text = 25
-                FourthTextBox.Text = I_1800
-                SecondComboBox.Enabled = True
+                txtShaftUnitWeight.Text = 25
+                txtShaftEs.Text = I_1800
+                cmbShaftInstallType.Enabled = True
             Case 1
-                ThirdTextBox.Text = 9.5
-                FourthTextBox.Text = I_1699R1
-                SecondComboBox.SelectedIndex = 1
-                SecondComboBox.Enabled = False
+                txtShaftUnitWeight.Text = 9.5
+                txtShaftEs.Text = I_1699R1
+                cmbShaftInstallType.SelectedIndex = 1
+                cmbShaftInstallType.Enabled = False
             Case 2
-                ThirdTextBox.Text = 70
-                FourthTextBox.Text = I_1699R2
-                SecondComboBox.SelectedIndex = 1
-                SecondComboBox.Enabled = False
+                txtShaftUnitWeight.Text = 70
+                txtShaftEs.Text = I_1699R2
+                cmbShaftInstallType.SelectedIndex = 1
+                cmbShaftInstallType.Enabled = False
         End Select
     End Sub
 End Class

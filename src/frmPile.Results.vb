@@ -6,7 +6,7 @@ Partial Public Class frmPile
 
     ''' <summary>
     ''' Fills the four factor charts in a new setup dialog with one point per print item, limits Y
-    ''' to the depth range in the seventh and eighth boxes, and shows it modally. Any error is shown
+    ''' to the depth range in txtLmin and txtLmax, and shows it modally. Any error is shown
     ''' in a message box.
     ''' </summary>
     Private Sub ShowPileCharts()
@@ -20,30 +20,30 @@ Partial Public Class frmPile
                     ' C1Chart leaves out points equal to Hole, so -99999 marks a gap rather than a
                     ' value.
                     .ChartGroups(0).ChartData.Hole = -99999
-                    .ChartArea.AxisY.Min = Val(Me.SeventhTextBox.Text)
-                    .ChartArea.AxisY.Max = Val(Me.EighthTextBox.Text)
+                    .ChartArea.AxisY.Min = Val(Me.txtLmin.Text)
+                    .ChartArea.AxisY.Max = Val(Me.txtLmax.Text)
                 End With
                 With .GetChNc()
                     .ChartGroups(0).ChartData(0).X.Clear()
                     .ChartGroups(0).ChartData(0).Y.Clear()
                     .ChartGroups(0).ChartData.Hole = -99999
                     .ChartArea.AxisX.Min = 0
-                    .ChartArea.AxisY.Min = Val(Me.SeventhTextBox.Text)
-                    .ChartArea.AxisY.Max = Val(Me.EighthTextBox.Text)
+                    .ChartArea.AxisY.Min = Val(Me.txtLmin.Text)
+                    .ChartArea.AxisY.Max = Val(Me.txtLmax.Text)
                 End With
                 With .GetChCa()
                     .ChartGroups(0).ChartData(0).X.Clear()
                     .ChartGroups(0).ChartData(0).Y.Clear()
                     .ChartGroups(0).ChartData.Hole = -99999
-                    .ChartArea.AxisY.Min = Val(Me.SeventhTextBox.Text)
-                    .ChartArea.AxisY.Max = Val(Me.EighthTextBox.Text)
+                    .ChartArea.AxisY.Min = Val(Me.txtLmin.Text)
+                    .ChartArea.AxisY.Max = Val(Me.txtLmax.Text)
                 End With
                 With .GetChKsTan()
                     .ChartGroups(0).ChartData(0).X.Clear()
                     .ChartGroups(0).ChartData(0).Y.Clear()
                     .ChartGroups(0).ChartData.Hole = -99999
-                    .ChartArea.AxisY.Min = Val(Me.SeventhTextBox.Text)
-                    .ChartArea.AxisY.Max = Val(Me.EighthTextBox.Text)
+                    .ChartArea.AxisY.Min = Val(Me.txtLmin.Text)
+                    .ChartArea.AxisY.Max = Val(Me.txtLmax.Text)
                 End With
                 ' Depth (PropertyOne) goes on Y for all four charts, and each chart takes a
                 ' different property on X. X and Y get one value per item so the pairs stay
@@ -148,8 +148,8 @@ Partial Public Class frmPile
 
                 ' Val returns 0 for empty or non-numeric text. ResetInputs sets both divisors to
                 ' 3.
-                ic1 = CSng(Val(Me.TenthTextBox.Text))
-                ic0 = CSng(Val(Me.EleventhTextBox.Text))
+                ic1 = CSng(Val(Me.txtFSs.Text))
+                ic0 = CSng(Val(Me.txtFSb.Text))
 
                 For index = 0 To ReportState.PrintItems.Length - 1
                     With ReportState.PrintItems(index)
@@ -163,7 +163,7 @@ Partial Public Class frmPile
                         ' back as 0 before any column or chart uses it. Exactly Single.MaxValue or
                         ' Single.MinValue is also zeroed, because the comparisons are strict.
                         If Not (.PropertyTwo < Single.MaxValue And .PropertyTwo > Single.MinValue) Then .PropertyTwo = 0
-                        If Me.ThirdComboBox.SelectedIndex = 0 Then
+                        If Me.cmbAnalysisMethod.SelectedIndex = 0 Then
                             ' kcps holds the previous row's PropertyTwo and starts at 0, so the
                             ' first row shows its whole value. Example: previous 8, current 12,
                             ' ic1 3 gives (12 - 8) / 3 = 1.333.
@@ -329,19 +329,19 @@ Partial Public Class frmPile
         End With
         chart.ChartArea.PlotArea.AlarmZones.Add(c1Alarm)
     End Sub
-    Private Sub HandleOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstCheckBox.CheckedChanged
+    Private Sub chkBell_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBell.CheckedChanged
         ' The end field and its label follow the check box, and focus moves to the field only when
         ' it becomes enabled.
-        Me.SixthTextBox.Enabled = Me.FirstCheckBox.Checked
-        Me.GetLabel7().Visible = Me.FirstCheckBox.Checked
-        If Me.FirstCheckBox.Checked = True Then
-            Me.SixthTextBox.Select()
+        Me.txtBellRatio.Enabled = Me.chkBell.Checked
+        Me.GetLabel7().Visible = Me.chkBell.Checked
+        If Me.chkBell.Checked = True Then
+            Me.txtBellRatio.Select()
         End If
     End Sub
-    Private Sub HandleSecondOptionToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondCheckBox.CheckedChanged
-        Me.FifthTextBox.Enabled = Me.SecondCheckBox.Checked
-        If Me.FifthTextBox.Enabled = True Then
-            Me.FifthTextBox.Select()
+    Private Sub chkGWT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGWT.CheckedChanged
+        Me.txtGWT.Enabled = Me.chkGWT.Checked
+        If Me.txtGWT.Enabled = True Then
+            Me.txtGWT.Select()
         End If
         ' Errors from here on are ignored, so a failure to create graphics or preset the scale
         ' leaves the toggle itself applied.
@@ -363,20 +363,20 @@ Partial Public Class frmPile
                 Exit Sub
             End If
 
-            Me.EleventhTextBox.Text = 3
-            Me.TenthTextBox.Text = 3
-            Me.ThirdComboBox.SelectedIndex = 0
+            Me.txtFSb.Text = 3
+            Me.txtFSs.Text = 3
+            Me.cmbAnalysisMethod.SelectedIndex = 0
             Me.GetPileComboBox().SelectedIndex = 0
-            Me.SecondComboBox.SelectedIndex = 0
-            Me.FirstTextBox.Text = ""
-            Me.SecondTextBox.Text = ""
-            Me.SixthTextBox.Text = 1.5
-            Me.FirstCheckBox.Checked = False
-            Me.SeventhTextBox.Text = ""
-            Me.EighthTextBox.Text = ""
-            Me.NinthTextBox.Text = ""
-            Me.FifthTextBox.Text = ""
-            Me.SecondCheckBox.Checked = False
+            Me.cmbShaftInstallType.SelectedIndex = 0
+            Me.txtDia_Bottom.Text = ""
+            Me.txtDia_Top.Text = ""
+            Me.txtBellRatio.Text = 1.5
+            Me.chkBell.Checked = False
+            Me.txtLmin.Text = ""
+            Me.txtLmax.Text = ""
+            Me.txtLsteps.Text = ""
+            Me.txtGWT.Text = ""
+            Me.chkGWT.Checked = False
             Me.GetPileGrid().Rows.Count = 1
 
             _currentFileName = StringTable.StringLookup.GetString(15268)

@@ -288,7 +288,7 @@ Partial Public Class frmPile
     End Function
 
     Private Function LoadFactorTextBox() As System.Windows.Forms.TextBox
-        Return SixthTextBox
+        Return txtBellRatio
     End Function
 
     Private Function ConeAngleTextBox() As System.Windows.Forms.TextBox
@@ -296,7 +296,7 @@ Partial Public Class frmPile
     End Function
 
     Private Function TopRatioComboBox() As System.Windows.Forms.ComboBox
-        Return FirstComboBox
+        Return cmbMaterial
     End Function
 
     Private Function VerticalScrollBar() As System.Windows.Forms.Label

@@ -22,11 +22,11 @@ Public Class CalculationTests
                 Ui.Type(grid, r, c, layers(r - 1)(c - 4))
             Next
         Next
-        main.SecondTextBox.Text = "0.6"
-        main.FirstTextBox.Text = "0.6"
-        main.SeventhTextBox.Text = "1"
-        main.EighthTextBox.Text = "10"
-        main.NinthTextBox.Text = "9"
+        main.txtDia_Top.Text = "0.6"
+        main.txtDia_Bottom.Text = "0.6"
+        main.txtLmin.Text = "1"
+        main.txtLmax.Text = "10"
+        main.txtLsteps.Text = "9"
         ReportPrinting.ReportState.CurrentProject.JobTitle = "Test job"
         ReportPrinting.ReportState.CurrentProject.Client = "Test client"
         Return main
@@ -61,20 +61,20 @@ Public Class CalculationTests
     <Fact>
     Public Sub PileInputsFollowMaterialAndOptions()
         Dim main As RalmeZa.frmPile = Ui.NewWindow()
-        main.FirstComboBox.SelectedIndex = 1
-        Assert.Equal("9.5", main.ThirdTextBox.Text)
-        Assert.Equal(CStr(10000000.0F), main.FourthTextBox.Text)
-        Assert.Equal(1, main.SecondComboBox.SelectedIndex)
-        Assert.False(main.SecondComboBox.Enabled)
-        main.FirstComboBox.SelectedIndex = 2
-        Assert.Equal(CStr(200000000.0F), main.FourthTextBox.Text)
-        main.FirstComboBox.SelectedIndex = 0
-        Assert.Equal(CStr(25000000.0F), main.FourthTextBox.Text)
-        Assert.True(main.SecondComboBox.Enabled)
-        main.FirstCheckBox.Checked = True
-        Assert.True(main.SixthTextBox.Enabled)
-        main.SecondCheckBox.Checked = True
-        Assert.True(main.FifthTextBox.Enabled)
+        main.cmbMaterial.SelectedIndex = 1
+        Assert.Equal("9.5", main.txtShaftUnitWeight.Text)
+        Assert.Equal(CStr(10000000.0F), main.txtShaftEs.Text)
+        Assert.Equal(1, main.cmbShaftInstallType.SelectedIndex)
+        Assert.False(main.cmbShaftInstallType.Enabled)
+        main.cmbMaterial.SelectedIndex = 2
+        Assert.Equal(CStr(200000000.0F), main.txtShaftEs.Text)
+        main.cmbMaterial.SelectedIndex = 0
+        Assert.Equal(CStr(25000000.0F), main.txtShaftEs.Text)
+        Assert.True(main.cmbShaftInstallType.Enabled)
+        main.chkBell.Checked = True
+        Assert.True(main.txtBellRatio.Enabled)
+        main.chkGWT.Checked = True
+        Assert.True(main.txtGWT.Enabled)
         main.FirstCheckBox2.Checked = True
         Assert.True(main.FirstTextBox2.Enabled)
         main.PileComboBox.SelectedIndex = 1
@@ -97,7 +97,7 @@ Public Class CalculationTests
         Next
         Ui.Type(grid, 1, 3, "Pile")
         Ui.Type(grid, 2, 3, "Clay")
-        main.SecondComboBox.SelectedIndex = 1
+        main.cmbShaftInstallType.SelectedIndex = 1
         grid.Row = 2
         grid.Row = 1
         Assert.True(main.GroupBox1.Visible)
@@ -183,8 +183,8 @@ Public Class CalculationTests
     <Fact>
     Public Sub CalculateWithEqualStartAndEndGivesThatOneDepth()
         Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
-        main.SeventhTextBox.Text = "5"
-        main.EighthTextBox.Text = "5"
+        main.txtLmin.Text = "5"
+        main.txtLmax.Text = "5"
         Dim bearingRows As Integer
         Dim depth As Object
         Ui.WithDialogs(Sub() main.ToolStripButton5.PerformClick(),
@@ -219,11 +219,11 @@ Public Class CalculationTests
     Public Sub NewClearsOnYesOrNoAndKeepsAllOnCancel()
         Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
         Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Cancel"))
-        Assert.Equal("0.6", main.FirstTextBox.Text)
+        Assert.Equal("0.6", main.txtDia_Bottom.Text)
         Assert.Equal("Sand", main.PileGrid.Rows(1)(1))
         Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Yes"))
-        Assert.Equal("", main.FirstTextBox.Text)
-        Assert.Equal("3", main.EleventhTextBox.Text)
+        Assert.Equal("", main.txtDia_Bottom.Text)
+        Assert.Equal("3", main.txtFSb.Text)
         Assert.Null(main.PileGrid.Rows(1)(1))
         Assert.Equal("", ReportPrinting.ReportState.CurrentProject.JobTitle)
         main.Hide()

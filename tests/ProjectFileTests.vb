@@ -57,25 +57,25 @@ Public Class ProjectFileTests
     <Fact>
     Public Sub SaveThenOpenRestoresTheInputsAndLayers()
         Dim main As RalmeZa.frmPile = CalculationTests.WindowWithTwoLayers()
-        main.SecondCheckBox.Checked = True
-        main.FifthTextBox.Text = "3"
-        main.FirstCheckBox.Checked = True
-        main.SixthTextBox.Text = "1.5"
+        main.chkGWT.Checked = True
+        main.txtGWT.Text = "3"
+        main.chkBell.Checked = True
+        main.txtBellRatio.Text = "1.5"
         main.SecondCheckBox2.Checked = False
         main.ThirdCheckBox.Checked = False
         main.SecondTextBox2.Text = "900"
         main.ThirdTextBox2.Text = "300"
         main.FourthTextBox2.Text = "25"
-        main.EleventhTextBox.Text = "2.5"
-        main.TenthTextBox.Text = "3"
-        main.SecondComboBox.SelectedIndex = 1
+        main.txtFSb.Text = "2.5"
+        main.txtFSs.Text = "3"
+        main.cmbShaftInstallType.SelectedIndex = 1
         main.PileComboBox.SelectedIndex = 1
-        main.ThirdTextBox.Text = "24"
-        main.FourthTextBox.Text = "30000000"
+        main.txtShaftUnitWeight.Text = "24"
+        main.txtShaftEs.Text = "30000000"
         main.FirstCheckBox2.Checked = True
         main.FirstTextBox2.Text = "40"
-        Dim boxes As Control() = {main.FirstTextBox2, main.FirstTextBox, main.SecondTextBox, main.ThirdTextBox, main.FourthTextBox, main.FifthTextBox,
-            main.SixthTextBox, main.SeventhTextBox, main.EighthTextBox, main.TenthTextBox, main.EleventhTextBox,
+        Dim boxes As Control() = {main.FirstTextBox2, main.txtDia_Bottom, main.txtDia_Top, main.txtShaftUnitWeight, main.txtShaftEs, main.txtGWT,
+            main.txtBellRatio, main.txtLmin, main.txtLmax, main.txtFSs, main.txtFSb,
             main.SecondTextBox2, main.ThirdTextBox2, main.FourthTextBox2}
         Dim before As Double() = boxes.Select(Function(b) Val(b.Text)).ToArray()
         Dim soil As String = Layers(main)
@@ -86,20 +86,20 @@ Public Class ProjectFileTests
         Assert.Equal(file, main.StatusMessageLabel.Text)
         ' Start again from nothing, then open the file.
         Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Yes"))
-        Assert.Equal("", main.FirstTextBox.Text)
+        Assert.Equal("", main.txtDia_Bottom.Text)
         main.FirstCheckBox2.Checked = False
         main.FirstTextBox2.Text = ""
         Ui.WithDialogs(Sub() main.ToolStripButton3.PerformClick(), Ui.ChooseFile(file))
         Assert.Equal(before, boxes.Select(Function(b) Val(b.Text)).ToArray())
-        Assert.True(main.SecondCheckBox.Checked)
-        Assert.True(main.FirstCheckBox.Checked)
+        Assert.True(main.chkGWT.Checked)
+        Assert.True(main.chkBell.Checked)
         Assert.True(main.FirstCheckBox2.Checked)
         Assert.False(main.SecondCheckBox2.Checked)
         Assert.False(main.ThirdCheckBox.Checked)
-        Assert.Equal(1, main.SecondComboBox.SelectedIndex)
+        Assert.Equal(1, main.cmbShaftInstallType.SelectedIndex)
         Assert.Equal(1, main.PileComboBox.SelectedIndex)
-        Assert.Equal(0, main.ThirdComboBox.SelectedIndex)
-        Assert.Equal(0, main.FirstComboBox.SelectedIndex)
+        Assert.Equal(0, main.cmbAnalysisMethod.SelectedIndex)
+        Assert.Equal(0, main.cmbMaterial.SelectedIndex)
         Assert.Equal(soil, Layers(main))
         Assert.Equal("Test job", ReportPrinting.ReportState.CurrentProject.JobTitle)
         main.Hide()

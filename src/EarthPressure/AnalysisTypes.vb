@@ -54,7 +54,7 @@ Partial Module AnalysisGlobals
         Public gPileRuns As PileRuns
 
         ''' <summary>
-        ''' The install type, SecondComboBox's index plus one: Sand takes the drilled rule.
+        ''' The install type, cmbShaftInstallType's index plus one: Sand takes the drilled rule.
         ''' </summary>
         Public Enum PileLevel
             Sand = 1
