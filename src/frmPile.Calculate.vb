@@ -161,12 +161,12 @@ Partial Public Class frmPile
         With ReportState.ReportOptions
             .Project = ReportState.CurrentProject
             .Settings.Parameters.UseLateralLimit = chkBell.Checked
-            .Settings.Parameters.UseInclination = GetFirstCheckBox.Checked
+            .Settings.Parameters.UseInclination = chkIsPipe.Checked
             .Settings.Parameters.FirstFactor = CSng(Val(txtLmin.Text))
             .Settings.Parameters.SecondFactor = CSng(Val(txtLmax.Text))
-            .Settings.Parameters.ThirdFactor = Val(GetSecondTextBox.Text)
-            .Settings.Parameters.FourthFactor = Val(GetThirdTextBox.Text)
-            .Settings.Parameters.FifthFactor = Val(GetFourthTextBox.Text)
+            .Settings.Parameters.ThirdFactor = Val(txtMaximumStructuralCapacity.Text)
+            .Settings.Parameters.FourthFactor = Val(txtMinimumCapacity.Text)
+            .Settings.Parameters.FifthFactor = Val(txtMaximumSettlement.Text)
             ' Combo indexes become 1-based codes; no selection (-1) gives 0.
             .DesignMethod = (GetPileComboBox.SelectedIndex + 1)
             .Profile.Layers = ReportState.ReportRows
@@ -175,12 +175,12 @@ Partial Public Class frmPile
             .Section.TopWidth = Val(txtDia_Top.Text)
             .Section.BottomWidth = Val(txtDia_Bottom.Text)
             ' A percent becomes a fraction, e.g. 25 gives 0.25. It is 0 when unchecked.
-            .Section.Cover = IIf(GetFirstCheckBox.Checked, Val(GetFirstTextBox.Text) / 100, 0)
+            .Section.Cover = IIf(chkIsPipe.Checked, Val(txtt.Text) / 100, 0)
             .Material.MaterialName = (cmbMaterial.SelectedIndex)
             .Material.UnitWeight = Val(txtShaftUnitWeight.Text)
             .Material.SaturatedUnitWeight = Val(txtShaftEs.Text)
-            .UseMaximumPressure = GetSecondCheckBox.Checked
-            .UseLimitingState = GetThirdCheckBox.Checked
+            .UseMaximumPressure = chkLimitEnd.Checked
+            .UseLimitingState = chkLimitSkin.Checked
             .WallCondition = cmbShaftInstallType.SelectedIndex + 1
             .Spacing.AlongSpacing = Val(txtFSb.Text)
             .Spacing.AcrossSpacing = Val(txtFSs.Text)

@@ -61,17 +61,17 @@ Partial Class frmPile
         Me.EleventhLabel2 = New System.Windows.Forms.Label()
         Me.txtFSs = New System.Windows.Forms.TextBox()
         Me.EleventhLabel = New System.Windows.Forms.Label()
-        Me.SecondCheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.chkLimitEnd = New System.Windows.Forms.CheckBox()
         Me.txtFSb = New System.Windows.Forms.TextBox()
-        Me.ThirdCheckBox = New System.Windows.Forms.CheckBox()
+        Me.chkLimitSkin = New System.Windows.Forms.CheckBox()
         Me.TwelfthLabel = New System.Windows.Forms.Label()
         Me.cmbAnalysisMethod = New System.Windows.Forms.ComboBox()
         Me.FirstTabPage2 = New System.Windows.Forms.TabPage()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.FirstTextBox2 = New System.Windows.Forms.TextBox()
-        Me.FirstCheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.txtt = New System.Windows.Forms.TextBox()
+        Me.chkIsPipe = New System.Windows.Forms.CheckBox()
         Me.SixthLabel2 = New System.Windows.Forms.Label()
         Me.txtLsteps = New System.Windows.Forms.TextBox()
         Me.TenthLabel = New System.Windows.Forms.Label()
@@ -84,10 +84,10 @@ Partial Class frmPile
         Me.EighthLabel2 = New System.Windows.Forms.Label()
         Me.NinthLabel2 = New System.Windows.Forms.Label()
         Me.FifthLabel2 = New System.Windows.Forms.Label()
-        Me.FourthTextBox2 = New System.Windows.Forms.TextBox()
+        Me.txtMaximumSettlement = New System.Windows.Forms.TextBox()
         Me.ThirdLabel2 = New System.Windows.Forms.Label()
-        Me.ThirdTextBox2 = New System.Windows.Forms.TextBox()
-        Me.SecondTextBox2 = New System.Windows.Forms.TextBox()
+        Me.txtMinimumCapacity = New System.Windows.Forms.TextBox()
+        Me.txtMaximumStructuralCapacity = New System.Windows.Forms.TextBox()
         Me.FourthLabel2 = New System.Windows.Forms.Label()
         Me.ThirdStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.FirstStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
@@ -728,18 +728,18 @@ Partial Class frmPile
         Me.EleventhLabel.TabIndex = 4
         Me.EleventhLabel.Text = "Poids volumique (kN/m3)"
         Me.EleventhLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'SecondCheckBox2
-        Me.SecondCheckBox2.AutoSize = True
-        Me.SecondCheckBox2.BackColor = System.Drawing.Color.Transparent
-        Me.SecondCheckBox2.Checked = True
-        Me.SecondCheckBox2.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.SecondCheckBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SecondCheckBox2.Location = New System.Drawing.Point(9, 90)
-        Me.SecondCheckBox2.Name = "ckbPression"
-        Me.SecondCheckBox2.Size = New System.Drawing.Size(194, 17)
-        Me.SecondCheckBox2.TabIndex = 3
-        Me.SecondCheckBox2.Text = "Appliquer un facteur de sécurité"
-        Me.SecondCheckBox2.UseVisualStyleBackColor = False
+        'chkLimitEnd
+        Me.chkLimitEnd.AutoSize = True
+        Me.chkLimitEnd.BackColor = System.Drawing.Color.Transparent
+        Me.chkLimitEnd.Checked = True
+        Me.chkLimitEnd.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkLimitEnd.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.chkLimitEnd.Location = New System.Drawing.Point(9, 90)
+        Me.chkLimitEnd.Name = "ckbPression"
+        Me.chkLimitEnd.Size = New System.Drawing.Size(194, 17)
+        Me.chkLimitEnd.TabIndex = 3
+        Me.chkLimitEnd.Text = "Appliquer un facteur de sécurité"
+        Me.chkLimitEnd.UseVisualStyleBackColor = False
         'txtFSb
         Me.txtFSb.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.txtFSb.Location = New System.Drawing.Point(233, 164)
@@ -747,18 +747,18 @@ Partial Class frmPile
         Me.txtFSb.Size = New System.Drawing.Size(43, 20)
         Me.txtFSb.TabIndex = 4
         Me.txtFSb.Text = "2.7"
-        'ThirdCheckBox
-        Me.ThirdCheckBox.AutoSize = True
-        Me.ThirdCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.ThirdCheckBox.Checked = True
-        Me.ThirdCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ThirdCheckBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ThirdCheckBox.Location = New System.Drawing.Point(9, 67)
-        Me.ThirdCheckBox.Name = "ck_Cu"
-        Me.ThirdCheckBox.Size = New System.Drawing.Size(212, 17)
-        Me.ThirdCheckBox.TabIndex = 2
-        Me.ThirdCheckBox.Text = "Appliquer un facteur de sécurité"
-        Me.ThirdCheckBox.UseVisualStyleBackColor = False
+        'chkLimitSkin
+        Me.chkLimitSkin.AutoSize = True
+        Me.chkLimitSkin.BackColor = System.Drawing.Color.Transparent
+        Me.chkLimitSkin.Checked = True
+        Me.chkLimitSkin.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkLimitSkin.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.chkLimitSkin.Location = New System.Drawing.Point(9, 67)
+        Me.chkLimitSkin.Name = "ck_Cu"
+        Me.chkLimitSkin.Size = New System.Drawing.Size(212, 17)
+        Me.chkLimitSkin.TabIndex = 2
+        Me.chkLimitSkin.Text = "Appliquer un facteur de sécurité"
+        Me.chkLimitSkin.UseVisualStyleBackColor = False
         'TwelfthLabel
         Me.TwelfthLabel.BackColor = System.Drawing.Color.Transparent
         Me.TwelfthLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
@@ -782,8 +782,8 @@ Partial Class frmPile
         Me.FirstTabPage2.Controls.Add(Me.Label7)
         Me.FirstTabPage2.Controls.Add(Me.Label5)
         Me.FirstTabPage2.Controls.Add(Me.Label3)
-        Me.FirstTabPage2.Controls.Add(Me.FirstTextBox2)
-        Me.FirstTabPage2.Controls.Add(Me.FirstCheckBox2)
+        Me.FirstTabPage2.Controls.Add(Me.txtt)
+        Me.FirstTabPage2.Controls.Add(Me.chkIsPipe)
         Me.FirstTabPage2.Controls.Add(Me.SixthLabel2)
         Me.FirstTabPage2.Controls.Add(Me.txtBellRatio)
         Me.FirstTabPage2.Controls.Add(Me.txtLsteps)
@@ -837,23 +837,23 @@ Partial Class frmPile
         Me.Label3.Size = New System.Drawing.Size(315, 3)
         Me.Label3.TabIndex = 20
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'FirstTextBox2
-        Me.FirstTextBox2.BackColor = System.Drawing.Color.White
-        Me.FirstTextBox2.Enabled = False
-        Me.FirstTextBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstTextBox2.Location = New System.Drawing.Point(251, 146)
-        Me.FirstTextBox2.Name = StringTable.StringLookup.GetString(5174)
-        Me.FirstTextBox2.Size = New System.Drawing.Size(43, 20)
-        Me.FirstTextBox2.TabIndex = 7
-        'FirstCheckBox2
-        Me.FirstCheckBox2.AutoSize = True
-        Me.FirstCheckBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstCheckBox2.Location = New System.Drawing.Point(7, 146)
-        Me.FirstCheckBox2.Name = StringTable.StringLookup.GetString(5186)
-        Me.FirstCheckBox2.Size = New System.Drawing.Size(200, 17)
-        Me.FirstCheckBox2.TabIndex = 6
-        Me.FirstCheckBox2.Text = StringTable.StringLookup.GetString(5208)
-        Me.FirstCheckBox2.UseVisualStyleBackColor = True
+        'txtt
+        Me.txtt.BackColor = System.Drawing.Color.White
+        Me.txtt.Enabled = False
+        Me.txtt.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtt.Location = New System.Drawing.Point(251, 146)
+        Me.txtt.Name = StringTable.StringLookup.GetString(5174)
+        Me.txtt.Size = New System.Drawing.Size(43, 20)
+        Me.txtt.TabIndex = 7
+        'chkIsPipe
+        Me.chkIsPipe.AutoSize = True
+        Me.chkIsPipe.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.chkIsPipe.Location = New System.Drawing.Point(7, 146)
+        Me.chkIsPipe.Name = StringTable.StringLookup.GetString(5186)
+        Me.chkIsPipe.Size = New System.Drawing.Size(200, 17)
+        Me.chkIsPipe.TabIndex = 6
+        Me.chkIsPipe.Text = StringTable.StringLookup.GetString(5208)
+        Me.chkIsPipe.UseVisualStyleBackColor = True
         'SixthLabel2
         Me.SixthLabel2.AutoSize = True
         Me.SixthLabel2.ForeColor = System.Drawing.Color.Gray
@@ -946,12 +946,12 @@ Partial Class frmPile
         Me.FifthLabel2.TabIndex = 6
         Me.FifthLabel2.Text = "Résistance maximum au cisaillement"
         Me.FifthLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'FourthTextBox2
-        Me.FourthTextBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FourthTextBox2.Location = New System.Drawing.Point(207, 157)
-        Me.FourthTextBox2.Name = "txtGamaPile_3"
-        Me.FourthTextBox2.Size = New System.Drawing.Size(58, 20)
-        Me.FourthTextBox2.TabIndex = 7
+        'txtMaximumSettlement
+        Me.txtMaximumSettlement.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtMaximumSettlement.Location = New System.Drawing.Point(207, 157)
+        Me.txtMaximumSettlement.Name = "txtGamaPile_3"
+        Me.txtMaximumSettlement.Size = New System.Drawing.Size(58, 20)
+        Me.txtMaximumSettlement.TabIndex = 7
         'ThirdLabel2
         Me.ThirdLabel2.AutoSize = True
         Me.ThirdLabel2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
@@ -961,18 +961,18 @@ Partial Class frmPile
         Me.ThirdLabel2.TabIndex = 1
         Me.ThirdLabel2.Text = "Ajuster la résistance"
         Me.ThirdLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        'ThirdTextBox2
-        Me.ThirdTextBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ThirdTextBox2.Location = New System.Drawing.Point(207, 127)
-        Me.ThirdTextBox2.Name = "txtC_CG2"
-        Me.ThirdTextBox2.Size = New System.Drawing.Size(58, 20)
-        Me.ThirdTextBox2.TabIndex = 5
-        'SecondTextBox2
-        Me.SecondTextBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.SecondTextBox2.Location = New System.Drawing.Point(207, 30)
-        Me.SecondTextBox2.Name = "txtQSCG_3"
-        Me.SecondTextBox2.Size = New System.Drawing.Size(58, 20)
-        Me.SecondTextBox2.TabIndex = 2
+        'txtMinimumCapacity
+        Me.txtMinimumCapacity.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtMinimumCapacity.Location = New System.Drawing.Point(207, 127)
+        Me.txtMinimumCapacity.Name = "txtC_CG2"
+        Me.txtMinimumCapacity.Size = New System.Drawing.Size(58, 20)
+        Me.txtMinimumCapacity.TabIndex = 5
+        'txtMaximumStructuralCapacity
+        Me.txtMaximumStructuralCapacity.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtMaximumStructuralCapacity.Location = New System.Drawing.Point(207, 30)
+        Me.txtMaximumStructuralCapacity.Name = "txtQSCG_3"
+        Me.txtMaximumStructuralCapacity.Size = New System.Drawing.Size(58, 20)
+        Me.txtMaximumStructuralCapacity.TabIndex = 2
         'FourthLabel2
         Me.FourthLabel2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.FourthLabel2.Location = New System.Drawing.Point(29, 130)
@@ -1250,9 +1250,9 @@ Partial Class frmPile
         Me.SecondTabPage.Controls.Add(Me.EleventhLabel)
         Me.SecondTabPage.Controls.Add(Me.cmbAnalysisMethod)
         Me.SecondTabPage.Controls.Add(Me.txtFSb)
-        Me.SecondTabPage.Controls.Add(Me.ThirdCheckBox)
+        Me.SecondTabPage.Controls.Add(Me.chkLimitSkin)
         Me.SecondTabPage.Controls.Add(Me.TwelfthLabel)
-        Me.SecondTabPage.Controls.Add(Me.SecondCheckBox2)
+        Me.SecondTabPage.Controls.Add(Me.chkLimitEnd)
         Me.SecondTabPage.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.SecondTabPage.Location = New System.Drawing.Point(4, 22)
         Me.SecondTabPage.Name = "TabPage4"
@@ -1288,9 +1288,9 @@ Partial Class frmPile
         Me.FourthTabPage.Controls.Add(Me.NinthLabel2)
         Me.FourthTabPage.Controls.Add(Me.FourthLabel2)
         Me.FourthTabPage.Controls.Add(Me.FifthLabel2)
-        Me.FourthTabPage.Controls.Add(Me.SecondTextBox2)
-        Me.FourthTabPage.Controls.Add(Me.FourthTextBox2)
-        Me.FourthTabPage.Controls.Add(Me.ThirdTextBox2)
+        Me.FourthTabPage.Controls.Add(Me.txtMaximumStructuralCapacity)
+        Me.FourthTabPage.Controls.Add(Me.txtMaximumSettlement)
+        Me.FourthTabPage.Controls.Add(Me.txtMinimumCapacity)
         Me.FourthTabPage.Controls.Add(Me.ThirdLabel2)
         Me.FourthTabPage.Location = New System.Drawing.Point(4, 22)
         Me.FourthTabPage.Name = "TabPage1"
@@ -1612,21 +1612,14 @@ Partial Class frmPile
     Friend WithEvents FirstLabel2 As System.Windows.Forms.Label
     Friend WithEvents TenthLabel2 As System.Windows.Forms.Label
     Friend WithEvents EleventhLabel2 As System.Windows.Forms.Label
-    Friend WithEvents SecondCheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents ThirdCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents FirstTabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents FirstTextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents FirstCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents SixthLabel2 As System.Windows.Forms.Label
     Friend WithEvents SecondLabel2 As System.Windows.Forms.Label
     Friend WithEvents SeventhLabel2 As System.Windows.Forms.Label
     Friend WithEvents EighthLabel2 As System.Windows.Forms.Label
     Friend WithEvents NinthLabel2 As System.Windows.Forms.Label
     Friend WithEvents FifthLabel2 As System.Windows.Forms.Label
-    Friend WithEvents FourthTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents ThirdLabel2 As System.Windows.Forms.Label
-    Friend WithEvents ThirdTextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents SecondTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents FourthLabel2 As System.Windows.Forms.Label
     Friend WithEvents MainMenuBar As System.Windows.Forms.MenuStrip
     Friend WithEvents ThirdMenuItem2 As System.Windows.Forms.ToolStripMenuItem

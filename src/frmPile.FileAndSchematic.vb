@@ -14,23 +14,23 @@ Partial Public Class frmPile
             Me.cmbAnalysisMethod().SelectedIndex = .Settings.Standard - 101
             ' Design method is stored 1-based; value 1 selects the first list entry.
             Me.GetPileComboBox().SelectedIndex = .DesignMethod - 1
-            Me.GetSecondCheckBox().Checked = .UseMaximumPressure
-            Me.GetThirdCheckBox().Checked = .UseLimitingState
+            Me.chkLimitEnd.Checked = .UseMaximumPressure
+            Me.chkLimitSkin.Checked = .UseLimitingState
             Me.txtFSb().Text = .Spacing.AlongSpacing
             Me.txtFSs().Text = .Spacing.AcrossSpacing
             Me.cmbShaftInstallType().SelectedIndex = .WallCondition - 1
-            Me.TopRatioComboBox().SelectedIndex = .Material.MaterialName
+            Me.cmbMaterial.SelectedIndex = .Material.MaterialName
             Me.txtShaftUnitWeight().Text = .Material.UnitWeight
             Me.txtShaftEs().Text = .Material.SaturatedUnitWeight
-            Me.GetSecondTextBox().Text = .Settings.Parameters.ThirdFactor
-            Me.ConeAngleTextBox().Text = .Settings.Parameters.FourthFactor
-            Me.GetFourthTextBox().Text = .Settings.Parameters.FifthFactor
+            Me.txtMaximumStructuralCapacity.Text = .Settings.Parameters.ThirdFactor
+            Me.txtMinimumCapacity.Text = .Settings.Parameters.FourthFactor
+            Me.txtMaximumSettlement.Text = .Settings.Parameters.FifthFactor
             Me.txtDia_Bottom().Text = .Section.BottomWidth
             Me.txtDia_Top().Text = .Section.TopWidth
-            Me.LoadFactorTextBox().Text = .LoadFactor
+            Me.txtBellRatio.Text = .LoadFactor
             Me.chkBell().Checked = .Settings.Parameters.UseLateralLimit
-            Me.GetFirstCheckBox().Checked = .Settings.Parameters.UseInclination
-            Me.GetFirstTextBox().Text = .Section.Cover * 100
+            Me.chkIsPipe.Checked = .Settings.Parameters.UseInclination
+            Me.txtt.Text = .Section.Cover * 100
             Me.txtLmin().Text = .Settings.Parameters.FirstFactor
             Me.txtLmax().Text = .Settings.Parameters.SecondFactor
             Me.txtLsteps().Text = ""
@@ -109,9 +109,9 @@ Partial Public Class frmPile
         ' Only the first unit system shows the grid and its related controls.
         Dim bAll As Boolean = IIf(Me.cmbAnalysisMethod().SelectedIndex = 0, False, True)
         Me.GetPileGrid().Visible = Not bAll
-        Me.VerticalScrollBar().Visible = Not bAll
-        Me.GetSecondCheckBox().Visible = Not bAll
-        Me.GetThirdCheckBox().Visible = Not bAll
+        Me.FirstLabel.Visible = Not bAll
+        Me.chkLimitEnd.Visible = Not bAll
+        Me.chkLimitSkin.Visible = Not bAll
         Me.cmbShaftInstallType().Visible = Not bAll
     End Sub
 
@@ -119,9 +119,9 @@ Partial Public Class frmPile
         ' Close asks first; only Yes goes on to OnFormClosed, which ends the program.
         Me.Close()
     End Sub
-    Private Sub chkTwoSoil_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstCheckBox2.CheckedChanged
-        Me.GetFirstTextBox().Enabled = Me.GetFirstCheckBox().Checked
-        If Me.GetFirstTextBox().Enabled Then Me.GetFirstTextBox().Select()
+    Private Sub chkIsPipe_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIsPipe.CheckedChanged
+        Me.txtt.Enabled = Me.chkIsPipe.Checked
+        If Me.txtt.Enabled Then Me.txtt.Select()
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
@@ -269,10 +269,10 @@ Partial Public Class frmPile
                 oPoint1(1).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) / 2) * (scaleFactor)
                 oPoint1(1).Y = iGround + (scaleFactor) * Val(Me.txtLmax().Text)
 
-                oPoint1(2).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) * Val(Me.LoadFactorTextBox().Text) / 2) * (scaleFactor)
+                oPoint1(2).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
                 oPoint1(2).Y = iGround + (scaleFactor) * (Val(Me.txtLmax().Text) + Val(Me.txtDia_Bottom().Text))
 
-                oPoint1(3).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom().Text) * Val(Me.LoadFactorTextBox().Text) / 2) * (scaleFactor)
+                oPoint1(3).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom().Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
                 oPoint1(3).Y = iGround + (scaleFactor) * (Val(Me.txtLmax().Text) + Val(Me.txtDia_Bottom().Text))
 
                 g.FillPolygon(Brushes.DarkSlateGray, oPoint1)

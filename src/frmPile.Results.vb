@@ -277,25 +277,25 @@ Partial Public Class frmPile
                     End With
                 End If
                 Dim chart As C1Chart
-                If Me.GetFourthTextBox().Text <> "" Then
+                If Me.txtMaximumSettlement.Text <> "" Then
                     chart = frmTables.GetSettlementChart()
                     ' A far edge of 100000 carries the zone past any plotted value.
-                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.GetFourthTextBox().Text)), 100000)
+                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.txtMaximumSettlement.Text)), 100000)
                     ' The chart comes back through ByRef and is stored on the form again after the
                     ' zone is added.
                     frmTables.SetSettlementChart(chart)
                 End If
-                If Me.GetSecondTextBox().Text <> "" Then
+                If Me.txtMaximumStructuralCapacity.Text <> "" Then
                     chart = frmTables.GetPallChart()
-                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.GetSecondTextBox().Text)), 100000)
+                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.txtMaximumStructuralCapacity.Text)), 100000)
                     frmTables.SetPallChart(chart)
                 End If
 
-                If Me.ThirdTextBox2.Text <> "" Then
+                If Me.txtMinimumCapacity.Text <> "" Then
                     chart = frmTables.GetPallChart()
                     ' With no dead-load value the far edge is -99999, which AddAlarmZone replaces
                     ' with the pall chart's X axis maximum. The red dead-load zone is added first.
-                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, CSng(Val(Me.ThirdTextBox2.Text)), CSng(IIf(Me.GetSecondTextBox().Text <> "", Val(Me.GetSecondTextBox().Text), -99999)))
+                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, CSng(Val(Me.txtMinimumCapacity.Text)), CSng(IIf(Me.txtMaximumStructuralCapacity.Text <> "", Val(Me.txtMaximumStructuralCapacity.Text), -99999)))
                     frmTables.SetPallChart(chart)
                     'cwl needs to be below deadload line
                 End If

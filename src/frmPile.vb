@@ -211,34 +211,6 @@ Partial Public Class frmPile
         Return PileComboBox
     End Function
 
-    Private Function GetFirstCheckBox() As System.Windows.Forms.CheckBox
-        Return FirstCheckBox2
-    End Function
-
-    Private Function GetFirstTextBox() As System.Windows.Forms.TextBox
-        Return FirstTextBox2
-    End Function
-
-    Private Function GetSecondCheckBox() As System.Windows.Forms.CheckBox
-        Return SecondCheckBox2
-    End Function
-
-    Private Function GetThirdCheckBox() As System.Windows.Forms.CheckBox
-        Return ThirdCheckBox
-    End Function
-
-    Private Function GetSecondTextBox() As System.Windows.Forms.TextBox
-        Return SecondTextBox2
-    End Function
-
-    Private Function GetThirdTextBox() As System.Windows.Forms.TextBox
-        Return ThirdTextBox2
-    End Function
-
-    Private Function GetFourthTextBox() As System.Windows.Forms.TextBox
-        Return FourthTextBox2
-    End Function
-
     Private Function GetPileNameBox() As System.Windows.Forms.TextBox
         Return PileNameBox
     End Function
@@ -285,22 +257,6 @@ Partial Public Class frmPile
 
     Private Function GetLabel7() As System.Windows.Forms.Label
         Return Label7
-    End Function
-
-    Private Function LoadFactorTextBox() As System.Windows.Forms.TextBox
-        Return txtBellRatio
-    End Function
-
-    Private Function ConeAngleTextBox() As System.Windows.Forms.TextBox
-        Return ThirdTextBox2
-    End Function
-
-    Private Function TopRatioComboBox() As System.Windows.Forms.ComboBox
-        Return cmbMaterial
-    End Function
-
-    Private Function VerticalScrollBar() As System.Windows.Forms.Label
-        Return FirstLabel
     End Function
 #End Region
 

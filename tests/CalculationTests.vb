@@ -75,8 +75,8 @@ Public Class CalculationTests
         Assert.True(main.txtBellRatio.Enabled)
         main.chkGWT.Checked = True
         Assert.True(main.txtGWT.Enabled)
-        main.FirstCheckBox2.Checked = True
-        Assert.True(main.FirstTextBox2.Enabled)
+        main.chkIsPipe.Checked = True
+        Assert.True(main.txtt.Enabled)
         main.PileComboBox.SelectedIndex = 1
         Assert.True(main.PileSelector.Enabled)
         main.PileComboBox.SelectedIndex = 0
@@ -131,9 +131,9 @@ Public Class CalculationTests
     <Fact>
     Public Sub CalculateShowsTablesChartsAndAlarmZones()
         Dim main As RalmeZa.frmPile = WindowWithTwoLayers()
-        main.SecondTextBox2.Text = "900"
-        main.ThirdTextBox2.Text = "300"
-        main.FourthTextBox2.Text = "25"
+        main.txtMaximumStructuralCapacity.Text = "900"
+        main.txtMinimumCapacity.Text = "300"
+        main.txtMaximumSettlement.Text = "25"
         Dim bearingRows, settlementRows, pileSeries, zonesPall, zonesSettl As Integer
         Dim lastDepth, lastSelfWeight As Object
         Ui.WithDialogs(Sub() main.ToolStripButton5.PerformClick(),

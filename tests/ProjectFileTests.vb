@@ -61,22 +61,22 @@ Public Class ProjectFileTests
         main.txtGWT.Text = "3"
         main.chkBell.Checked = True
         main.txtBellRatio.Text = "1.5"
-        main.SecondCheckBox2.Checked = False
-        main.ThirdCheckBox.Checked = False
-        main.SecondTextBox2.Text = "900"
-        main.ThirdTextBox2.Text = "300"
-        main.FourthTextBox2.Text = "25"
+        main.chkLimitEnd.Checked = False
+        main.chkLimitSkin.Checked = False
+        main.txtMaximumStructuralCapacity.Text = "900"
+        main.txtMinimumCapacity.Text = "300"
+        main.txtMaximumSettlement.Text = "25"
         main.txtFSb.Text = "2.5"
         main.txtFSs.Text = "3"
         main.cmbShaftInstallType.SelectedIndex = 1
         main.PileComboBox.SelectedIndex = 1
         main.txtShaftUnitWeight.Text = "24"
         main.txtShaftEs.Text = "30000000"
-        main.FirstCheckBox2.Checked = True
-        main.FirstTextBox2.Text = "40"
-        Dim boxes As Control() = {main.FirstTextBox2, main.txtDia_Bottom, main.txtDia_Top, main.txtShaftUnitWeight, main.txtShaftEs, main.txtGWT,
+        main.chkIsPipe.Checked = True
+        main.txtt.Text = "40"
+        Dim boxes As Control() = {main.txtt, main.txtDia_Bottom, main.txtDia_Top, main.txtShaftUnitWeight, main.txtShaftEs, main.txtGWT,
             main.txtBellRatio, main.txtLmin, main.txtLmax, main.txtFSs, main.txtFSb,
-            main.SecondTextBox2, main.ThirdTextBox2, main.FourthTextBox2}
+            main.txtMaximumStructuralCapacity, main.txtMinimumCapacity, main.txtMaximumSettlement}
         Dim before As Double() = boxes.Select(Function(b) Val(b.Text)).ToArray()
         Dim soil As String = Layers(main)
         Dim file As String = IO.Path.Combine(TempFolder(), "job.pip")
@@ -87,15 +87,15 @@ Public Class ProjectFileTests
         ' Start again from nothing, then open the file.
         Ui.WithDialogs(Sub() main.NinthMenuItem.PerformClick(), Ui.Press("Yes"))
         Assert.Equal("", main.txtDia_Bottom.Text)
-        main.FirstCheckBox2.Checked = False
-        main.FirstTextBox2.Text = ""
+        main.chkIsPipe.Checked = False
+        main.txtt.Text = ""
         Ui.WithDialogs(Sub() main.ToolStripButton3.PerformClick(), Ui.ChooseFile(file))
         Assert.Equal(before, boxes.Select(Function(b) Val(b.Text)).ToArray())
         Assert.True(main.chkGWT.Checked)
         Assert.True(main.chkBell.Checked)
-        Assert.True(main.FirstCheckBox2.Checked)
-        Assert.False(main.SecondCheckBox2.Checked)
-        Assert.False(main.ThirdCheckBox.Checked)
+        Assert.True(main.chkIsPipe.Checked)
+        Assert.False(main.chkLimitEnd.Checked)
+        Assert.False(main.chkLimitSkin.Checked)
         Assert.Equal(1, main.cmbShaftInstallType.SelectedIndex)
         Assert.Equal(1, main.PileComboBox.SelectedIndex)
         Assert.Equal(0, main.cmbAnalysisMethod.SelectedIndex)
