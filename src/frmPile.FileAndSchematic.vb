@@ -9,33 +9,33 @@ Partial Public Class frmPile
         With ReportPrinting.ReportState.ReportOptions
             ReportPrinting.ReportState.CurrentProject = .Project
             Me.GetStatusMessageLabel().Text = .FilePath
-            ' Unit system codes are offset by 101 in the list, so code 101 selects index 0 and 102
+            ' Analysis codes start at EndBearing (101), so code 101 selects index 0 and 102
             ' selects index 1.
-            Me.cmbAnalysisMethod().SelectedIndex = .Settings.Standard - 101
+            Me.cmbAnalysisMethod.SelectedIndex = .Settings.Standard - ReportPrinting.ReportState.LevelCode.EndBearing
             ' Design method is stored 1-based; value 1 selects the first list entry.
             Me.GetPileComboBox().SelectedIndex = .DesignMethod - 1
             Me.chkLimitEnd.Checked = .UseMaximumPressure
             Me.chkLimitSkin.Checked = .UseLimitingState
-            Me.txtFSb().Text = .Spacing.AlongSpacing
-            Me.txtFSs().Text = .Spacing.AcrossSpacing
-            Me.cmbShaftInstallType().SelectedIndex = .WallCondition - 1
+            Me.txtFSb.Text = .Spacing.AlongSpacing
+            Me.txtFSs.Text = .Spacing.AcrossSpacing
+            Me.cmbShaftInstallType.SelectedIndex = .WallCondition - 1
             Me.cmbMaterial.SelectedIndex = .Material.MaterialName
-            Me.txtShaftUnitWeight().Text = .Material.UnitWeight
-            Me.txtShaftEs().Text = .Material.SaturatedUnitWeight
+            Me.txtShaftUnitWeight.Text = .Material.UnitWeight
+            Me.txtShaftEs.Text = .Material.SaturatedUnitWeight
             Me.txtMaximumStructuralCapacity.Text = .Settings.Parameters.ThirdFactor
             Me.txtMinimumCapacity.Text = .Settings.Parameters.FourthFactor
             Me.txtMaximumSettlement.Text = .Settings.Parameters.FifthFactor
-            Me.txtDia_Bottom().Text = .Section.BottomWidth
-            Me.txtDia_Top().Text = .Section.TopWidth
+            Me.txtDia_Bottom.Text = .Section.BottomWidth
+            Me.txtDia_Top.Text = .Section.TopWidth
             Me.txtBellRatio.Text = .LoadFactor
-            Me.chkBell().Checked = .Settings.Parameters.UseLateralLimit
+            Me.chkBell.Checked = .Settings.Parameters.UseLateralLimit
             Me.chkIsPipe.Checked = .Settings.Parameters.UseInclination
             Me.txtt.Text = .Section.Cover * 100
-            Me.txtLmin().Text = .Settings.Parameters.FirstFactor
-            Me.txtLmax().Text = .Settings.Parameters.SecondFactor
-            Me.txtLsteps().Text = ""
-            Me.txtGWT().Text = .Profile.Water.Level
-            Me.chkGWT().Checked = .Profile.Water.HasWaterTable
+            Me.txtLmin.Text = .Settings.Parameters.FirstFactor
+            Me.txtLmax.Text = .Settings.Parameters.SecondFactor
+            Me.txtLsteps.Text = ""
+            Me.txtGWT.Text = .Profile.Water.Level
+            Me.chkGWT.Checked = .Profile.Water.HasWaterTable
             If .ReportTitle <> "" Then
                 ' The soil grid is kept in ReportTitle as rows joined by "|" with cells joined by
                 ' ",". Nothing is loaded into the grid when it is empty.
@@ -106,13 +106,13 @@ Partial Public Class frmPile
 
 #Region "GUI Control"
     Private Sub cmbAnalysisMethod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAnalysisMethod.SelectedIndexChanged
-        ' Only the first unit system shows the grid and its related controls.
-        Dim bAll As Boolean = IIf(Me.cmbAnalysisMethod().SelectedIndex = 0, False, True)
+        ' Only the first analysis method shows the grid and its related controls.
+        Dim bAll As Boolean = IIf(Me.cmbAnalysisMethod.SelectedIndex = 0, False, True)
         Me.GetPileGrid().Visible = Not bAll
         Me.FirstLabel.Visible = Not bAll
         Me.chkLimitEnd.Visible = Not bAll
         Me.chkLimitSkin.Visible = Not bAll
-        Me.cmbShaftInstallType().Visible = Not bAll
+        Me.cmbShaftInstallType.Visible = Not bAll
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhMenuItem.Click
@@ -199,15 +199,15 @@ Partial Public Class frmPile
             Dim myBrush As New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Wave, Color.FromArgb(255, 0, 0, 250), Color.Transparent)
 
             'draw WaterDepth
-            If Me.chkGWT().Checked Then
+            If Me.chkGWT.Checked Then
                 ' Water line height is ground plus level times scale. At 20 px per unit, a level
                 ' of 5 lies at y = 140.
-                rPileDepth = iGround + (Val(Me.txtGWT().Text) * scaleFactor)
+                rPileDepth = iGround + (Val(Me.txtGWT.Text) * scaleFactor)
                 Dim p As New Pen(System.Drawing.Color.Blue)
                 p.Width = 2
                 p.Brush = Brushes.Cyan
                 ' The hatched fill runs from the water level down to the bottom of the last layer.
-                g.FillRectangle(myBrush, New Rectangle(xStart, iGround + (Val(Me.txtGWT().Text) * scaleFactor), xWidth, (iTotalDepth - Val(Me.txtGWT().Text)) * scaleFactor))
+                g.FillRectangle(myBrush, New Rectangle(xStart, iGround + (Val(Me.txtGWT.Text) * scaleFactor), xWidth, (iTotalDepth - Val(Me.txtGWT.Text)) * scaleFactor))
                 g.DrawLine(p, xStart, rPileDepth, xWidth, rPileDepth)
                 p.Dispose()
             End If
@@ -247,33 +247,33 @@ Partial Public Class frmPile
             ' Its top width comes from txtDia_Top, its bottom width from txtDia_Bottom and its
             ' depth from txtLmax. Widths use the same scale as depth, so proportions are
             ' kept.
-            oPoint(0).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Top().Text) / 2) * (scaleFactor)
+            oPoint(0).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Top.Text) / 2) * (scaleFactor)
             oPoint(0).Y = iGround
-            oPoint(1).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Top().Text) / 2) * (scaleFactor)
+            oPoint(1).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Top.Text) / 2) * (scaleFactor)
             oPoint(1).Y = iGround
-            oPoint(2).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom().Text) / 2) * (scaleFactor)
-            oPoint(2).Y = iGround + (scaleFactor) * Val(Me.txtLmax().Text)
-            oPoint(3).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) / 2) * (scaleFactor)
-            oPoint(3).Y = iGround + (scaleFactor) * Val(Me.txtLmax().Text)
+            oPoint(2).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom.Text) / 2) * (scaleFactor)
+            oPoint(2).Y = iGround + (scaleFactor) * Val(Me.txtLmax.Text)
+            oPoint(3).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom.Text) / 2) * (scaleFactor)
+            oPoint(3).Y = iGround + (scaleFactor) * Val(Me.txtLmax.Text)
 
             g.FillPolygon(Brushes.DarkSlateGray, oPoint)
 
             ' This adds a piece below the pile whose height equals the txtDia_Bottom width. Its
             ' base is that width times LoadFactor; a width of 1 with factor 2 gives a base 2 wide.
-            If Me.chkBell().Checked Then
+            If Me.chkBell.Checked Then
                 Dim oPoint1(3) As PointF
 
-                oPoint1(0).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom().Text) / 2) * (scaleFactor)
-                oPoint1(0).Y = iGround + (scaleFactor) * Val(Me.txtLmax().Text)
+                oPoint1(0).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom.Text) / 2) * (scaleFactor)
+                oPoint1(0).Y = iGround + (scaleFactor) * Val(Me.txtLmax.Text)
 
-                oPoint1(1).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) / 2) * (scaleFactor)
-                oPoint1(1).Y = iGround + (scaleFactor) * Val(Me.txtLmax().Text)
+                oPoint1(1).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom.Text) / 2) * (scaleFactor)
+                oPoint1(1).Y = iGround + (scaleFactor) * Val(Me.txtLmax.Text)
 
-                oPoint1(2).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom().Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
-                oPoint1(2).Y = iGround + (scaleFactor) * (Val(Me.txtLmax().Text) + Val(Me.txtDia_Bottom().Text))
+                oPoint1(2).X = xStart + (xWidth / 2) - (Val(Me.txtDia_Bottom.Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
+                oPoint1(2).Y = iGround + (scaleFactor) * (Val(Me.txtLmax.Text) + Val(Me.txtDia_Bottom.Text))
 
-                oPoint1(3).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom().Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
-                oPoint1(3).Y = iGround + (scaleFactor) * (Val(Me.txtLmax().Text) + Val(Me.txtDia_Bottom().Text))
+                oPoint1(3).X = xStart + (xWidth / 2) + (Val(Me.txtDia_Bottom.Text) * Val(Me.txtBellRatio.Text) / 2) * (scaleFactor)
+                oPoint1(3).Y = iGround + (scaleFactor) * (Val(Me.txtLmax.Text) + Val(Me.txtDia_Bottom.Text))
 
                 g.FillPolygon(Brushes.DarkSlateGray, oPoint1)
             End If
@@ -363,7 +363,7 @@ Partial Public Class frmPile
     Private Sub cmbShaftInstallType_SelectedIndexChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles cmbShaftInstallType.SelectedIndexChanged
         ' Index 0 locks the type selector on its first entry, and any other index unlocks it on
         ' the second.
-        If Me.cmbShaftInstallType().SelectedIndex = 0 Then
+        If Me.cmbShaftInstallType.SelectedIndex = 0 Then
             Me.GetTypeSelector().SelectedIndex = 0
             Me.GetTypeSelector().Enabled = False
         Else

@@ -28,7 +28,7 @@ Partial Public Class frmPile
 
             ' With the first option of cmbShaftInstallType only type 0 is allowed; otherwise type 0 is
             ' not, and is bumped to 1.
-            If cmbShaftInstallType().SelectedIndex = 0 Then
+            If cmbShaftInstallType.SelectedIndex = 0 Then
                 GetTypeSelector().SelectedIndex = 0
                 GetTypeSelector().Enabled = False
             Else
@@ -53,7 +53,7 @@ Partial Public Class frmPile
 
 
         If Convert.ToString(GetPileGrid().Rows(GetPileGrid().Row)(25)) <> "" Then
-            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(Val(GetPileGrid().Rows(GetPileGrid().Row)(26))), CType(cmbShaftInstallType().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
+            GetInfoLabel().Text = "Area = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(Val(GetPileGrid().Rows(GetPileGrid().Row)(26))), CType(cmbShaftInstallType.SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
         End If
 
     End Sub
@@ -110,7 +110,7 @@ Partial Public Class frmPile
         If GetPileComboBox().SelectedIndex = 1 Then
 
             ' Assembly type 0 is refused for this combination and replaced by 1.
-            If GetTypeSelector().SelectedIndex = 0 And cmbShaftInstallType().SelectedIndex = 1 Then
+            If GetTypeSelector().SelectedIndex = 0 And cmbShaftInstallType.SelectedIndex = 1 Then
                 MsgBox("The selected assembly method is not welded." & vbCrLf & "Please, set the following design parameters:" & vbCrLf & "- Bending material yield stress" & vbCrLf & "- Ultimate tension stress", 64)
                 GetTypeSelector().SelectedIndex = 1
             End If
@@ -127,9 +127,9 @@ Partial Public Class frmPile
 
         Try
             ' The level enum starts one above the combo index, hence the +1.
-            GetCountLabel().Text = "Allowable stress = " & Math.Round(ReportState.ReportOptions.Coefficients.PassiveCoefficientOf(CSng(Val(GetPileNameBox().Text)), CType(GetPileSelector().SelectedIndex, AnalysisGlobals.PileType), CType(cmbShaftInstallType().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel), CType(GetTypeSelector().SelectedIndex, AnalysisGlobals.PileOption)), 1) & " Pa"
+            GetCountLabel().Text = "Allowable stress = " & Math.Round(ReportState.ReportOptions.Coefficients.PassiveCoefficientOf(CSng(Val(GetPileNameBox().Text)), CType(GetPileSelector().SelectedIndex, AnalysisGlobals.PileType), CType(cmbShaftInstallType.SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel), CType(GetTypeSelector().SelectedIndex, AnalysisGlobals.PileOption)), 1) & " Pa"
 
-            GetCountLabel().Text &= vbCrLf & "Yield stress - LRFD = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(cmbShaftInstallType().SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
+            GetCountLabel().Text &= vbCrLf & "Yield stress - LRFD = " & Math.Round(ReportState.ReportOptions.Coefficients.ReactionModulus(CSng(GetPileGrid().Rows(GetPileGrid().Row)(26).ToString), CType(cmbShaftInstallType.SelectedIndex + 1, AnalysisGlobals.WallAnalysis.PileLevel)), 1)
 
         Catch ex As Exception
             GetCountLabel().Text = "Allowable stress = NaN"
