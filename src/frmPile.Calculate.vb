@@ -203,8 +203,8 @@ Partial Public Class frmPile
             WallAnalysis.WallHeight = CurrentY
             With ReportState.PrintItems(iCount)
                 .PropertyOne = CurrentY
-                .PropertyTwo = ReportState.ReportOptions.ComputePassiveForce
-                .PropertyThree = ReportState.ReportOptions.ComputeActiveForce
+                .PropertyTwo = ReportState.ReportOptions.ComputeSkinFriction
+                .PropertyThree = ReportState.ReportOptions.ComputeEndBearing
                 .PropertyFour = ReportState.ReportOptions.SelfWeight
                 .PropertyFive = ReportState.ReportOptions.TotalForce
 

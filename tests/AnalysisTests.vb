@@ -89,18 +89,18 @@ Public Class AnalysisTests
         w.DesignMethod = SectionShape.Driven
         ' The cap (effective stress at 20 widths, 204.4) lies above the total stress of 200: nothing is cut.
         w.UseMaximumPressure = True
-        Assert.Equal(CSng(Math.PI / 4 * 200), w.ComputeActiveForce(), 2)
+        Assert.Equal(CSng(Math.PI / 4 * 200), w.ComputeEndBearing(), 2)
         ' phi 30 puts the cap at 5 widths: 100 - 48.9 = 51.1.
         w = Pile(30, 0)
         w.Settings.Standard = ReportPrinting.ReportState.LevelCode.EndBearing
         w.DesignMethod = SectionShape.Driven
         w.UseMaximumPressure = True
-        Assert.Equal(CSng(Math.PI / 4 * 51.1), w.ComputeActiveForce(), 2)
+        Assert.Equal(CSng(Math.PI / 4 * 51.1), w.ComputeEndBearing(), 2)
         w.UseMaximumPressure = False
-        Assert.Equal(CSng(Math.PI / 4 * 200), w.ComputeActiveForce(), 2)
+        Assert.Equal(CSng(Math.PI / 4 * 200), w.ComputeEndBearing(), 2)
         ' A tip below the last layer has no soil to bear on.
         WallAnalysis.WallHeight = 25
-        Assert.Throws(Of InvalidOperationException)(Function() w.ComputeActiveForce())
+        Assert.Throws(Of InvalidOperationException)(Function() w.ComputeEndBearing())
     End Sub
 
     <Fact>
@@ -109,14 +109,14 @@ Public Class AnalysisTests
         Dim w As WallAnalysis = Pile(30, -1)
         w.Settings.StandardCase = ReportPrinting.ReportState.LevelCode.SkinFriction
         ' No water: perimeter times the stress at mid depth (100) times K times 10 m.
-        Assert.Equal(CSng(Math.PI * 100 * k * 10), w.ComputePassiveForce(), 1)
+        Assert.Equal(CSng(Math.PI * 100 * k * 10), w.ComputeSkinFriction(), 1)
         ' Water at 4 m: 4 m at the stress of 2 m (40), 6 m at the stress of 7 m (140 - 3 x 9.78).
         w = Pile(30, 4)
         w.Settings.StandardCase = ReportPrinting.ReportState.LevelCode.SkinFriction
-        Assert.Equal(CSng(Math.PI * k * (40 * 4 + (140 - 3 * 9.78) * 6)), w.ComputePassiveForce(), 1)
+        Assert.Equal(CSng(Math.PI * k * (40 * 4 + (140 - 3 * 9.78) * 6)), w.ComputeSkinFriction(), 1)
         ' The other case computes no skin friction.
         w.Settings.StandardCase = ReportPrinting.ReportState.LevelCode.EndBearing
-        Assert.Equal(0.0F, w.ComputePassiveForce())
+        Assert.Equal(0.0F, w.ComputeSkinFriction())
     End Sub
 
     <Fact>
@@ -126,8 +126,8 @@ Public Class AnalysisTests
         w.DesignMethod = SectionShape.Driven
         w.Profile.Layers(0).Cohesion = 20000
         w.Profile.Layers(0).LayerModulus = 0.3
-        Dim baseForce As Single = w.ComputeActiveForce()
-        w.ComputePassiveForce()
+        Dim baseForce As Single = w.ComputeEndBearing()
+        w.ComputeSkinFriction()
         w.ComputePressures(OutputFormat.Smooth)
         ' Shortening: base load times length over modulus and area; base: q B / Es (1 - nu^2) 0.88.
         Assert.Equal(CSng(200 * 10 / 25000000.0), w.Pressures.ActiveComponent, 6)
@@ -138,7 +138,7 @@ Public Class AnalysisTests
         w.Spacing.AlongSpacing = 2
         w.Spacing.AcrossSpacing = 3
         w.Settings.StandardCase = ReportPrinting.ReportState.LevelCode.SkinFriction
-        Dim skin As Single = w.ComputePassiveForce()
+        Dim skin As Single = w.ComputeSkinFriction()
         Assert.Equal(baseForce / 2 + skin / 3 - CSng(Math.PI / 4 * 10 * 25), w.TotalForce(), 1)
     End Sub
 End Class

@@ -429,7 +429,7 @@ Partial Module AnalysisGlobals
         End Property
 
         ''' <summary>
-        ''' Uses baseLoad and sideLoad, which only ComputeActiveForce and ComputePassiveForce set,
+        ''' Uses baseLoad and sideLoad, which only ComputeEndBearing and ComputeSkinFriction set,
         ''' so call those first or both contributions are zero. At least one soil layer is needed,
         ''' since the last layer's LayerModulus is read. A zero average cohesion gives an infinite
         ''' or NaN result rather than an error.
@@ -457,7 +457,7 @@ Partial Module AnalysisGlobals
         End Function
 
 
-        Public Function ComputeActiveForce() As Single
+        Public Function ComputeEndBearing() As Single
             Dim layer As SoilLayer
             Dim factorSquared As Single
             ' The layer at the tip depth is required, because the code below dereferences it. A
@@ -502,7 +502,7 @@ Partial Module AnalysisGlobals
             Return layer.EarthPressure
         End Function
 
-        Public Function ComputePassiveForce() As Single
+        Public Function ComputeSkinFriction() As Single
             Dim layerIndex As Integer
             Dim upperPart As Single
             Dim total As Single
@@ -612,7 +612,7 @@ Partial Module AnalysisGlobals
             ' Calling both force methods also refreshes baseLoad and sideLoad. For example, active
             ' 100 with AlongSpacing 2, passive 300 with AcrossSpacing 3 and self weight 40 give 50
             ' + 100 − 40 = 110.
-            Return ComputeActiveForce() / Spacing.AlongSpacing + ComputePassiveForce() / Spacing.AcrossSpacing - SelfWeight()
+            Return ComputeEndBearing() / Spacing.AlongSpacing + ComputeSkinFriction() / Spacing.AcrossSpacing - SelfWeight()
         End Function
 
         Public Function FrictionFromSpt(ByVal angle As Single) As Single
