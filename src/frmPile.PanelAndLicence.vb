@@ -73,7 +73,7 @@ Partial Public Class frmPile
         ' Material 0 is refused in this mode; after the message, 1 is selected instead.
         If GetPileComboBox().SelectedIndex = 1 Then
             If GetPileSelector().SelectedIndex = 0 Then
-                MsgBox("The selected material is not ductile. " & vbCrLf & "Please, set the following design parameters:" & vbCrLf & "- Bending material yield stress" & vbCrLf & "- Ultimate tension stress", 64)
+                MsgBox("The selected material is not ductile. " & vbCrLf & "Please, set the following design parameters:" & vbCrLf & "- Bending material yield stress" & vbCrLf & "- Ultimate tension stress", MsgBoxStyle.Information)
                 GetPileSelector().SelectedIndex = 1
             End If
         End If
@@ -111,7 +111,7 @@ Partial Public Class frmPile
 
             ' Assembly type 0 is refused for this combination and replaced by 1.
             If GetTypeSelector().SelectedIndex = 0 And cmbShaftInstallType.SelectedIndex = 1 Then
-                MsgBox("The selected assembly method is not welded." & vbCrLf & "Please, set the following design parameters:" & vbCrLf & "- Bending material yield stress" & vbCrLf & "- Ultimate tension stress", 64)
+                MsgBox("The selected assembly method is not welded." & vbCrLf & "Please, set the following design parameters:" & vbCrLf & "- Bending material yield stress" & vbCrLf & "- Ultimate tension stress", MsgBoxStyle.Information)
                 GetTypeSelector().SelectedIndex = 1
             End If
 
@@ -186,8 +186,8 @@ Partial Public Class frmPile
 
         On Error Resume Next
 
-        ' Style 36 is Yes/No with a question icon; only an explicit No cancels.
-        If MsgBox("The selected row will be deleted. " & vbCrLf & vbCrLf & "Continue?" & vbCrLf & vbCrLf & "(material" & GetPileGrid().Rows(GetPileGrid().Row)(1).ToString, 36) = MsgBoxResult.No Then Exit Sub
+        ' Only an explicit No cancels.
+        If MsgBox("The selected row will be deleted. " & vbCrLf & vbCrLf & "Continue?" & vbCrLf & vbCrLf & "(material" & GetPileGrid().Rows(GetPileGrid().Row)(1).ToString, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         GetPileGrid().Rows.Remove(GetPileGrid().Row)
 
         GetPictureBox().Refresh()
