@@ -8,7 +8,7 @@ Partial Class frmPile
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPile))
-        Me.FirstLabel = New System.Windows.Forms.Label()
+        Me.lblSoilLayers = New System.Windows.Forms.Label()
         Me.cmbShaftInstallType = New System.Windows.Forms.ComboBox()
         Me.SeventhLabel = New System.Windows.Forms.Label()
         Me.txtShaftEs = New System.Windows.Forms.TextBox()
@@ -197,14 +197,14 @@ Partial Class frmPile
         Me.StatusBar.SuspendLayout()
         CType(Me.PictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        'FirstLabel
-        Me.FirstLabel.AutoSize = True
-        Me.FirstLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.FirstLabel.Location = New System.Drawing.Point(2, 13)
-        Me.FirstLabel.Name = "lblSchema"
-        Me.FirstLabel.Size = New System.Drawing.Size(192, 13)
-        Me.FirstLabel.TabIndex = 0
-        Me.FirstLabel.Text = "Nom du schéma pris dans la définition"
+        'lblSoilLayers
+        Me.lblSoilLayers.AutoSize = True
+        Me.lblSoilLayers.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lblSoilLayers.Location = New System.Drawing.Point(2, 13)
+        Me.lblSoilLayers.Name = "lblSchema"
+        Me.lblSoilLayers.Size = New System.Drawing.Size(192, 13)
+        Me.lblSoilLayers.TabIndex = 0
+        Me.lblSoilLayers.Text = "Nom du schéma pris dans la définition"
         'cmbShaftInstallType
         Me.cmbShaftInstallType.BackColor = System.Drawing.Color.White
         Me.cmbShaftInstallType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -350,7 +350,7 @@ Partial Class frmPile
         'FirstTabPage
         Me.FirstTabPage.Controls.Add(Me.ContactLink)
         Me.FirstTabPage.Controls.Add(Me.Label6)
-        Me.FirstTabPage.Controls.Add(Me.FirstLabel)
+        Me.FirstTabPage.Controls.Add(Me.lblSoilLayers)
         Me.FirstTabPage.Controls.Add(Me.txtGWT)
         Me.FirstTabPage.Controls.Add(Me.Button1)
         Me.FirstTabPage.Controls.Add(Me.chkGWT)

@@ -109,7 +109,7 @@ Partial Public Class frmPile
         ' Only the first analysis method shows the grid and its related controls.
         Dim bAll As Boolean = IIf(Me.cmbAnalysisMethod.SelectedIndex = 0, False, True)
         Me.GetPileGrid().Visible = Not bAll
-        Me.FirstLabel.Visible = Not bAll
+        Me.lblSoilLayers.Visible = Not bAll
         Me.chkLimitEnd.Visible = Not bAll
         Me.chkLimitSkin.Visible = Not bAll
         Me.cmbShaftInstallType.Visible = Not bAll

@@ -1,7 +1,6 @@
 Partial Class frmPile
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FirstLabel As System.Windows.Forms.Label
     Friend WithEvents SecondLabel As System.Windows.Forms.Label
     Friend WithEvents ThirdLabel As System.Windows.Forms.Label
     Friend WithEvents FourthLabel As System.Windows.Forms.Label
