@@ -162,8 +162,8 @@ Partial Public Class frmPile
             .Project = ReportState.CurrentProject
             .Settings.Parameters.UseLateralLimit = chkBell.Checked
             .Settings.Parameters.UseInclination = chkIsPipe.Checked
-            .Settings.Parameters.FirstFactor = CSng(Val(txtLmin.Text))
-            .Settings.Parameters.SecondFactor = CSng(Val(txtLmax.Text))
+            .Settings.Parameters.FirstFactor = Val(txtLmin.Text)
+            .Settings.Parameters.SecondFactor = Val(txtLmax.Text)
             .Settings.Parameters.ThirdFactor = Val(txtMaximumStructuralCapacity.Text)
             .Settings.Parameters.FourthFactor = Val(txtMinimumCapacity.Text)
             .Settings.Parameters.FifthFactor = Val(txtMaximumSettlement.Text)

@@ -148,8 +148,8 @@ Partial Public Class frmPile
 
                 ' Val returns 0 for empty or non-numeric text. ResetInputs sets both divisors to
                 ' 3.
-                ic1 = CSng(Val(Me.txtFSs.Text))
-                ic0 = CSng(Val(Me.txtFSb.Text))
+                ic1 = Val(Me.txtFSs.Text)
+                ic0 = Val(Me.txtFSb.Text)
 
                 For index = 0 To ReportState.PrintItems.Length - 1
                     With ReportState.PrintItems(index)
@@ -280,14 +280,14 @@ Partial Public Class frmPile
                 If Me.txtMaximumSettlement.Text <> "" Then
                     chart = frmTables.GetSettlementChart()
                     ' A far edge of 100000 carries the zone past any plotted value.
-                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.txtMaximumSettlement.Text)), 100000)
+                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, Val(Me.txtMaximumSettlement.Text), 100000)
                     ' The chart comes back through ByRef and is stored on the form again after the
                     ' zone is added.
                     frmTables.SetSettlementChart(chart)
                 End If
                 If Me.txtMaximumStructuralCapacity.Text <> "" Then
                     chart = frmTables.GetPallChart()
-                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, CSng(Val(Me.txtMaximumStructuralCapacity.Text)), 100000)
+                    AddAlarmZone(chart, System.Drawing.Color.DarkRed, Val(Me.txtMaximumStructuralCapacity.Text), 100000)
                     frmTables.SetPallChart(chart)
                 End If
 
@@ -295,7 +295,7 @@ Partial Public Class frmPile
                     chart = frmTables.GetPallChart()
                     ' With no dead-load value the far edge is -99999, which AddAlarmZone replaces
                     ' with the pall chart's X axis maximum. The red dead-load zone is added first.
-                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, CSng(Val(Me.txtMinimumCapacity.Text)), CSng(IIf(Me.txtMaximumStructuralCapacity.Text <> "", Val(Me.txtMaximumStructuralCapacity.Text), -99999)))
+                    AddAlarmZone(chart, System.Drawing.Color.DarkGreen, Val(Me.txtMinimumCapacity.Text), IIf(Me.txtMaximumStructuralCapacity.Text <> "", Val(Me.txtMaximumStructuralCapacity.Text), -99999))
                     frmTables.SetPallChart(chart)
                     'cwl needs to be below deadload line
                 End If
