@@ -259,7 +259,7 @@ Partial Public Class frmPile
             g.FillPolygon(Brushes.DarkSlateGray, oPoint)
 
             ' This adds a piece below the pile whose height equals the txtDia_Bottom width. Its
-            ' base is that width times LoadFactor; a width of 1 with factor 2 gives a base 2 wide.
+            ' base is that width times the bell ratio; a width of 1 with ratio 2 gives a base 2 wide.
             If Me.chkBell.Checked Then
                 Dim oPoint1(3) As PointF
 
